@@ -80,7 +80,6 @@ Partial Public Class Form1
 
         Dim regValue As String
         Dim regValue2 As String
-        Dim regValue3 As String
         Dim regValue4 As String
 
         ' One Try wraps the whole loop, so the first failure stops it. Rows added so far stay, the
@@ -123,9 +122,8 @@ Partial Public Class Form1
                 End If
 
 10:
-                ' Shown as stored in the registry; a missing value shows as "2".
-                regValue3 = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "ImagePath", "2")
-                LVW.SubItems.Add(regValue3)
+                ' The path as Tropopoiisi cleaned it above.
+                LVW.SubItems.Add(regValue4)
                 ' Column 4 is the key name that ServiceController and sc config need. The display
                 ' name in column 0 can't be used for those calls.
                 LVW.SubItems.Add(SingleSvc.ServiceName) 'Sevicename
@@ -1269,14 +1267,14 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' On XP only a message is shown; Form2 opens on other systems.
+    ''' On XP only a message is shown; Optimize_Dlg opens on other systems.
     ''' </summary>
     Private Sub KryptonLinkLabel7_Click() Handles KryptonLinkLabel7.Click
 
         If winverisxp = True Then
             MsgBox("Gartalin Services Manager was designed to optimize only Windows Vista - 7 services." & vbCr & "Please, use Gartalin Ultimate Tweaker to optimize Windows Xp services.", MsgBoxStyle.Information, "'Optimize Services' function works only for Windows Vista and Seven...")
         Else
-            Form2.Show()
+            Optimize_Dlg.Show()
         End If
 
     End Sub
@@ -1382,8 +1380,14 @@ Partial Public Class Form1
     ''' ShortText "Windows Search" and LongText "Automatic (Delayed)".
     ''' </summary>
     Private Sub OpenFileDialog1_FileOk() Handles OpenFileDialog1.FileOk
+        OpenProfile(OpenFileDialog1.FileName)
+    End Sub
 
-        Dim selectedFileName As String = OpenFileDialog1.FileName
+    ''' <summary>
+    ''' Fills Dialog1 from a profile file and shows it ready to load; used by FileOk and by
+    ''' Optimize_Dlg.
+    ''' </summary>
+    Friend Sub OpenProfile(ByVal selectedFileName As String)
         Try
             Dim lines As String() = System.IO.File.ReadAllLines(selectedFileName)
             For Each line As String In lines
