@@ -1,0 +1,104 @@
+Imports System.Reflection
+Imports Microsoft.Win32
+
+''' <summary>
+''' Drives the program's forms as a user would, on the test's thread, and resets the stand-ins'
+''' service store from stubs/seed before each test.
+''' </summary>
+Module Ui
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+    Friend Const ServicesKey As String = "SYSTEM\CurrentControlSet\Services\"
+
+    ''' <summary>
+    ''' Closes every open form and lays the seeded store anew.
+    ''' </summary>
+    Sub Fresh()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Dim seed As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "seed")
+        Dim store As String = Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH")
+        Dim services As String = IO.Path.Combine(store, "LocalMachine", "system", "currentcontrolset", "services")
+        If IO.Directory.Exists(services) Then IO.Directory.Delete(services, True)
+        For Each file As String In IO.Directory.GetFiles(seed, "*", IO.SearchOption.AllDirectories)
+            Dim target As String = store & file.Substring(seed.Length)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(target))
+            IO.File.Copy(file, target)
+        Next
+    End Sub
+
+    Function Stored(ByVal service As String, ByVal name As String) As Object
+        Return Registry.LocalMachine.OpenSubKey(ServicesKey & service).GetValue(name)
+    End Function
+
+    Sub Pump()
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The default instance of Form1 that the program itself uses, shown and filled.
+    ''' </summary>
+    Function Shown() As WindowsApplication1.Form1
+        Dim form As WindowsApplication1.Form1 = My.MyProject.Forms.Form1
+        form.Show()
+        Pump()
+        Return form
+    End Function
+
+    Sub Click(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", Hidden).Invoke(control, New Object() {EventArgs.Empty})
+        Pump()
+    End Sub
+
+    Function Member(ByVal owner As Object, ByVal name As String) As Object
+        Dim prop As PropertyInfo = owner.GetType().GetProperty(name, Hidden)
+        If prop IsNot Nothing Then Return prop.GetValue(owner)
+        Return owner.GetType().GetField(name, Hidden).GetValue(owner)
+    End Function
+
+    Function Row(ByVal list As ListView, ByVal text As String) As ListViewItem
+        Return list.Items.Cast(Of ListViewItem)().Single(Function(item) item.Text = text)
+    End Function
+
+    Sub SelectRow(ByVal list As ListView, ByVal text As String)
+        list.SelectedItems.Clear()
+        Row(list, text).Selected = True
+        Click(list)
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action that opens modal windows and answers them as a user would: a message box is
+    ''' read and closed; a file dialog gets the file name typed in and its Open or Save button
+    ''' pressed; any other modal form is handed to onForm, then closed. Returns the messages shown.
+    ''' </summary>
+    Function Answering(ByVal action As Action, Optional ByVal dialog As FileDialog = Nothing, Optional ByVal fileName As String = Nothing, Optional ByVal onForm As Action(Of Form) = Nothing) As List(Of String)
+        Dim messages As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If Not f.Modal OrElse Not f.Visible Then Continue For
+                    If f.GetType().Name = "MessageBoxForm" Then
+                        messages.Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
+                        f.Close()
+                    ElseIf dialog IsNot Nothing AndAlso DirectCast(Member(dialog, "fileNameComboBox"), Control).FindForm() Is f Then
+                        DirectCast(Member(dialog, "fileNameComboBox"), Control).Text = fileName
+                        DirectCast(Member(dialog, "openSaveButton"), Button).PerformClick()
+                    Else
+                        If onForm IsNot Nothing Then onForm(f)
+                        f.Close()
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+            Pump()
+        Finally
+            timer.Dispose()
+        End Try
+        Return messages
+    End Function
+End Module
