@@ -27,9 +27,20 @@ Module Ui
         Next
     End Sub
 
+    ''' <summary>
+    ''' Mono keeps an open key's values in memory, so every key is closed once read or written.
+    ''' </summary>
     Function Stored(ByVal service As String, ByVal name As String) As Object
-        Return Registry.LocalMachine.OpenSubKey(ServicesKey & service).GetValue(name)
+        Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(ServicesKey & service)
+            Return key.GetValue(name)
+        End Using
     End Function
+
+    Sub Store(ByVal service As String, ByVal name As String, ByVal value As Integer)
+        Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(ServicesKey & service, True)
+            key.SetValue(name, value, RegistryValueKind.DWord)
+        End Using
+    End Sub
 
     Sub Pump()
         For i As Integer = 1 To 5

@@ -1458,10 +1458,9 @@ Partial Public Class Form1
         Dialog1.KryptonCheckBox1.Visible = False
     End Sub
     ''' <summary>
-    ''' IComparer used by the ListView. ToString on a subitem yields "ListViewSubItem: {text}". That
-    ''' prefix is the same for every row, so the order still follows the text. The comparison uses
-    ''' VB's = and &gt; on strings, so the project's Option Compare setting decides how case is
-    ''' handled.
+    ''' IComparer used by the ListView. Subitems are compared by their Text (Mono's ToString gives
+    ''' the same text for every subitem). The comparison uses VB's = and &gt; on strings, so the
+    ''' project's Option Compare setting decides how case is handled.
     ''' </summary>
     Public Class ListViewSorter
         Implements IComparer
@@ -1487,8 +1486,8 @@ Partial Public Class Form1
                 stringY = listviewY.Text
             Else
                 ' A SortColumn beyond a row's subitem count throws here.
-                stringX = listviewX.SubItems(SortColumn).ToString()
-                stringY = listviewY.SubItems(SortColumn).ToString()
+                stringX = listviewX.SubItems(SortColumn).Text
+                stringY = listviewY.SubItems(SortColumn).Text
             End If
             If stringX = stringY Then
                 Return 0
