@@ -7,9 +7,7 @@ Imports WindowsApplication1
 ''' Form1's service jobs, through its own handlers, the service-manager stand-in and sc.
 ''' </summary>
 Public Class ServiceTests
-    Public Sub New()
-        Fresh()
-    End Sub
+    Inherits UiTest
 
     Private Shared Function Texts(ByVal item As ListViewItem) As String()
         Return item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()

@@ -1,9 +1,7 @@
 Imports WindowsApplication1
 
 Public Class StartTests
-    Public Sub New()
-        Fresh()
-    End Sub
+    Inherits UiTest
 
     ''' <summary>
     ''' Job 1: the program started from its executable keeps its window open; a copy started while

@@ -10,12 +10,17 @@ Module Ui
     Friend Const ServicesKey As String = "SYSTEM\CurrentControlSet\Services\"
 
     ''' <summary>
-    ''' Closes every open form and lays the seeded store anew.
+    ''' Closes every open form, drops this thread's default forms (a hidden Dialog1 keeps its items)
+    ''' and lays the seeded store anew.
     ''' </summary>
     Sub Fresh()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
+        With My.MyProject.Forms
+            .Form1 = Nothing : .Dialog1 = Nothing : .Dialog2 = Nothing : .Optimize_Dlg = Nothing
+            .Main = Nothing : .Profiles = Nothing : .About = Nothing
+        End With
         Dim seed As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "seed")
         Dim store As String = Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH")
         Dim services As String = IO.Path.Combine(store, "LocalMachine", "system", "currentcontrolset", "services")
@@ -63,10 +68,18 @@ Module Ui
         Pump()
     End Sub
 
+    ''' <summary>
+    ''' A private member of the object's class or of a base class.
+    ''' </summary>
     Function Member(ByVal owner As Object, ByVal name As String) As Object
-        Dim prop As PropertyInfo = owner.GetType().GetProperty(name, Hidden)
-        If prop IsNot Nothing Then Return prop.GetValue(owner)
-        Return owner.GetType().GetField(name, Hidden).GetValue(owner)
+        Dim type As Type = owner.GetType()
+        Do
+            Dim prop As PropertyInfo = type.GetProperty(name, Hidden)
+            If prop IsNot Nothing Then Return prop.GetValue(owner)
+            Dim field As FieldInfo = type.GetField(name, Hidden)
+            If field IsNot Nothing Then Return field.GetValue(owner)
+            type = type.BaseType
+        Loop
     End Function
 
     Function Row(ByVal list As ListView, ByVal text As String) As ListViewItem
@@ -82,10 +95,12 @@ Module Ui
     ''' <summary>
     ''' Runs an action that opens modal windows and answers them as a user would: a message box is
     ''' read and closed; a file dialog gets the file name typed in and its Open or Save button
-    ''' pressed; any other modal form is handed to onForm, then closed. Returns the messages shown.
+    ''' pressed; any other modal form is handed to onForm, then closed. onMessage runs while a
+    ''' message box is open. Returns the messages shown.
     ''' </summary>
-    Function Answering(ByVal action As Action, Optional ByVal dialog As FileDialog = Nothing, Optional ByVal fileName As String = Nothing, Optional ByVal onForm As Action(Of Form) = Nothing) As List(Of String)
+    Function Answering(ByVal action As Action, Optional ByVal dialog As FileDialog = Nothing, Optional ByVal fileName As String = Nothing, Optional ByVal onForm As Action(Of Form) = Nothing, Optional ByVal onMessage As Action = Nothing) As List(Of String)
         Dim messages As New List(Of String)
+        Dim picked As Boolean = False
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
@@ -93,10 +108,14 @@ Module Ui
                     If Not f.Modal OrElse Not f.Visible Then Continue For
                     If f.GetType().Name = "MessageBoxForm" Then
                         messages.Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
+                        If onMessage IsNot Nothing Then onMessage()
                         f.Close()
                     ElseIf dialog IsNot Nothing AndAlso DirectCast(Member(dialog, "fileNameComboBox"), Control).FindForm() Is f Then
+                        If picked Then Continue For
+                        picked = True
                         DirectCast(Member(dialog, "fileNameComboBox"), Control).Text = fileName
-                        DirectCast(Member(dialog, "openSaveButton"), Button).PerformClick()
+                        ' Clicked after this tick, so that the timer answers what the click opens.
+                        f.BeginInvoke(New Action(AddressOf DirectCast(Member(dialog, "openSaveButton"), Button).PerformClick))
                     Else
                         If onForm IsNot Nothing Then onForm(f)
                         f.Close()
@@ -113,3 +132,18 @@ Module Ui
         Return messages
     End Function
 End Module
+
+''' <summary>
+''' A test of the program's forms: each starts and ends with Fresh.
+''' </summary>
+Public MustInherit Class UiTest
+    Implements IDisposable
+
+    Protected Sub New()
+        Fresh()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Fresh()
+    End Sub
+End Class
