@@ -21,6 +21,7 @@ Module Ui
             .Form1 = Nothing : .Dialog1 = Nothing : .Dialog2 = Nothing : .Optimize_Dlg = Nothing
             .Main = Nothing : .Profiles = Nothing : .About = Nothing
         End With
+        Registry.CurrentUser.DeleteSubKeyTree("Software\Gartalin Ultimate Tools", False)
         Dim seed As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "seed")
         Dim store As String = Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH")
         Dim services As String = IO.Path.Combine(store, "LocalMachine", "system", "currentcontrolset", "services")

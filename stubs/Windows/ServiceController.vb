@@ -18,7 +18,7 @@ Namespace System.ServiceProcess
     Public Class ServiceController
         Inherits ComponentModel.Component
 
-        Friend Const ServicesKey As String = "SYSTEM\CurrentControlSet\Services"
+        Private Const ServicesKey As String = "SYSTEM\CurrentControlSet\Services"
         ' Type bits of a Win32 service, own process or shared; drivers have neither.
         Private Const Win32Service As Integer = &H30
         Private Const Disabled As Integer = 4
@@ -63,7 +63,11 @@ Namespace System.ServiceProcess
             Throw New InvalidOperationException("Service " & name & " was not found on computer '.'.")
         End Function
 
-        Private Function Read(ByVal valueName As String, ByVal fallback As Object) As Object
+        ''' <summary>
+        ''' Mono shares one store entry among the open keys of a service and empties it when one of
+        ''' them closes, so a key is opened for each read or write and closed at once.
+        ''' </summary>
+        Friend Function Read(ByVal valueName As String, ByVal fallback As Object) As Object
             Using key As RegistryKey = Open()
                 Return key.GetValue(valueName, fallback)
             End Using

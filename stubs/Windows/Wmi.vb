@@ -22,9 +22,7 @@ Namespace WbemScripting
             Dim instances As New SWbemObjectSet
             If String.Equals(className, "Win32_BaseService", StringComparison.OrdinalIgnoreCase) Then
                 For Each service As ServiceController In ServiceController.GetServices()
-                    Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(ServiceController.ServicesKey & "\" & service.ServiceName)
-                        instances.Add(New SWbemObject With {.DisplayName = service.DisplayName, .Description = CStr(key.GetValue("Description"))})
-                    End Using
+                    instances.Add(New SWbemObject With {.DisplayName = service.DisplayName, .Description = CStr(service.Read("Description", Nothing))})
                 Next
             End If
             Return instances
