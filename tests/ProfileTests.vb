@@ -73,6 +73,7 @@ Public Class ProfileTests
             Sub() during = form.Enabled & " " & dialog.Enabled & " " & My.MyProject.Forms.Dialog2.ProgressBar1.Value & "/" & My.MyProject.Forms.Dialog2.ProgressBar1.Maximum)
         Assert.Equal({"Profile ' Mine.mzs' applied successfully!"}, messages)
         Assert.Equal("False False 3/5", during)
+        Assert.True(dialog.IsDisposed)
         Assert.True(form.Enabled)
         Assert.Equal({"Running", "Automatic"}, {Row(form.Panelara, "Application Experience").SubItems(1).Text, Row(form.Panelara, "Application Experience").SubItems(2).Text})
         Assert.Equal({"Stopped", "Disabled"}, {Row(form.Panelara, "Print Spooler").SubItems(1).Text, Row(form.Panelara, "Print Spooler").SubItems(2).Text})

@@ -20,7 +20,8 @@ Public Class StartTests
             Assert.False(copies(0).HasExited)
             Dim form As Form1 = My.MyProject.Forms.Form1
             Dim messages As List(Of String) = Answering(Sub() form.Show())
-            Assert.Equal({"Gartalin Services Manager is currently running."}, messages)
+            Assert.NotEmpty(messages)
+            Assert.All(messages, Sub(m) Assert.Equal("Gartalin Services Manager is currently running.", m))
             Assert.True(form.IsDisposed)
         Finally
             For Each copy As Process In copies

@@ -50,6 +50,17 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonForm
         Inherits Form
+
+        Private Const WM_CLOSE As Integer = &H10
+
+        ''' <summary>
+        ''' Windows closes a disabled form that is asked to close (Dialog1 closes itself while it
+        ''' applies a profile, disabled); Mono ignores the request, so the form is enabled for it.
+        ''' </summary>
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            If m.Msg = WM_CLOSE AndAlso Not Enabled Then Enabled = True
+            MyBase.WndProc(m)
+        End Sub
     End Class
 
     Public Class KryptonMessageBox
@@ -166,6 +177,7 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Public Sub New()
             Values = New LabelValues(Me)
+            AutoSize = True
         End Sub
 
         Public ReadOnly Property Values As LabelValues
