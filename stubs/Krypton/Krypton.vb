@@ -204,8 +204,8 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonHeaderGroup
         Inherits KryptonPanel
 
-        Private ReadOnly primaryHeader As New Label With {.Dock = DockStyle.Top, .Height = 26, .TextAlign = ContentAlignment.MiddleLeft, .BackColor = SystemColors.ActiveCaption}
-        Private ReadOnly secondaryHeader As New Label With {.Dock = DockStyle.Bottom, .Height = 22, .TextAlign = ContentAlignment.MiddleLeft, .BackColor = SystemColors.InactiveCaption}
+        Private ReadOnly primaryHeader As New Label With {.Dock = DockStyle.Top, .Height = 26, .UseMnemonic = False, .TextAlign = ContentAlignment.MiddleLeft, .BackColor = SystemColors.ActiveCaption}
+        Private ReadOnly secondaryHeader As New Label With {.Dock = DockStyle.Bottom, .Height = 22, .UseMnemonic = False, .TextAlign = ContentAlignment.MiddleLeft, .BackColor = SystemColors.InactiveCaption}
 
         Private Sub FitPanel()
             Dim bottom As Integer = If(HeaderVisibleSecondary, secondaryHeader.Height, 0)
