@@ -45,17 +45,16 @@ Namespace System.ServiceProcess
         End Function
 
         ''' <summary>
-        ''' Opens the service's key; a name is a service name or a display name, as on Windows.
+        ''' Opens the service's key; a name is a service name or else a display name, as on Windows.
         ''' </summary>
         Private Function Open(Optional ByVal writable As Boolean = False) As RegistryKey
             Using services As RegistryKey = Registry.LocalMachine.OpenSubKey(ServicesKey)
                 If services IsNot Nothing Then
+                    Dim key As RegistryKey = services.OpenSubKey(name, writable)
+                    If key IsNot Nothing Then Return key
                     For Each subName As String In services.GetSubKeyNames()
-                        Dim key As RegistryKey = services.OpenSubKey(subName, writable)
-                        If String.Equals(subName, name, StringComparison.OrdinalIgnoreCase) OrElse
-                           String.Equals(CStr(key.GetValue("DisplayName")), name, StringComparison.OrdinalIgnoreCase) Then
-                            Return key
-                        End If
+                        key = services.OpenSubKey(subName, writable)
+                        If String.Equals(CStr(key.GetValue("DisplayName")), name, StringComparison.OrdinalIgnoreCase) Then Return key
                         key.Close()
                     Next
                 End If
