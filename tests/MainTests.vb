@@ -137,9 +137,9 @@ Public Class MainTests
         Dim messages As List(Of String) = Answering(Sub() Click(profiles.KryptonButton1))
         Assert.Equal({"Profile applied successfully!"}, messages)
         Assert.Equal(profiles.ProgressBar1.Maximum, profiles.ProgressBar1.Value)
-        Assert.Equal({"Running", "Automatic"}, {Row(form.ListView1, "Application Experience").SubItems(1).Text, Row(form.ListView1, "Application Experience").SubItems(2).Text})
-        Assert.Equal({"Stopped", "Disabled"}, {Row(form.ListView1, "Print Spooler").SubItems(1).Text, Row(form.ListView1, "Print Spooler").SubItems(2).Text})
-        Assert.Equal({"Stopped", "Manual"}, {Row(form.ListView1, "Acme Backup Agent").SubItems(1).Text, Row(form.ListView1, "Acme Backup Agent").SubItems(2).Text})
+        Assert.Equal({"Running", "Automatic"}, StatusAndType(form.ListView1, "Application Experience"))
+        Assert.Equal({"Stopped", "Disabled"}, StatusAndType(form.ListView1, "Print Spooler"))
+        Assert.Equal({"Stopped", "Manual"}, StatusAndType(form.ListView1, "Acme Backup Agent"))
     End Sub
 
     <Fact>

@@ -75,9 +75,9 @@ Public Class ProfileTests
         Assert.Equal("False False 3/5", during)
         Assert.True(dialog.IsDisposed)
         Assert.True(form.Enabled)
-        Assert.Equal({"Running", "Automatic"}, {Row(form.Panelara, "Application Experience").SubItems(1).Text, Row(form.Panelara, "Application Experience").SubItems(2).Text})
-        Assert.Equal({"Stopped", "Disabled"}, {Row(form.Panelara, "Print Spooler").SubItems(1).Text, Row(form.Panelara, "Print Spooler").SubItems(2).Text})
-        Assert.Equal({"Running", "Manual"}, {Row(form.Panelara, "Acme Backup Agent").SubItems(1).Text, Row(form.Panelara, "Acme Backup Agent").SubItems(2).Text})
+        Assert.Equal({"Running", "Automatic"}, StatusAndType(form.Panelara, "Application Experience"))
+        Assert.Equal({"Stopped", "Disabled"}, StatusAndType(form.Panelara, "Print Spooler"))
+        Assert.Equal({"Running", "Manual"}, StatusAndType(form.Panelara, "Acme Backup Agent"))
         Assert.Equal(4, Stored("Spooler", "Start"))
     End Sub
 

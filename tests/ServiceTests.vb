@@ -20,6 +20,15 @@ Public Class ServiceTests
         Return String.Join(" ", links.Where(Function(l) l.Value.Enabled).Select(Function(l) l.Key))
     End Function
 
+    ''' <summary>
+    ''' The Start/Stop toggle's caption and whether the toggle, Automatic, Delayed, Manual and Disable
+    ''' items are enabled.
+    ''' </summary>
+    Private Shared Function MenuState(ByVal form As Form1) As String()
+        Return {form.ToolStripMenuItem2.Text, form.ToolStripMenuItem2.Enabled.ToString(), form.ToolStripMenuItem3.Enabled.ToString(),
+                form.DelayedAutoStartToolStripMenuItem.Enabled.ToString(), form.ToolStripMenuItem4.Enabled.ToString(), form.ToolStripMenuItem5.Enabled.ToString()}
+    End Function
+
     Private Shared Sub OpenMenu(ByVal form As Form1)
         form.ContextMenuStrip1.Show(form.Panelara, Drawing.Point.Empty)
         Pump()
@@ -130,16 +139,12 @@ Public Class ServiceTests
         Dim form As Form1 = Shown()
         SelectRow(form.Panelara, "Print Spooler")
         OpenMenu(form)
-        Assert.Equal({"Stop", "True", "False", "True", "True", "True"},
-                     {form.ToolStripMenuItem2.Text, form.ToolStripMenuItem2.Enabled.ToString(), form.ToolStripMenuItem3.Enabled.ToString(),
-                      form.DelayedAutoStartToolStripMenuItem.Enabled.ToString(), form.ToolStripMenuItem4.Enabled.ToString(), form.ToolStripMenuItem5.Enabled.ToString()})
+        Assert.Equal({"Stop", "True", "False", "True", "True", "True"}, MenuState(form))
         form.ContextMenuStrip1.Close()
 
         SelectRow(form.Panelara, "Fax")
         OpenMenu(form)
-        Assert.Equal({"Start", "False", "True", "True", "True", "False"},
-                     {form.ToolStripMenuItem2.Text, form.ToolStripMenuItem2.Enabled.ToString(), form.ToolStripMenuItem3.Enabled.ToString(),
-                      form.DelayedAutoStartToolStripMenuItem.Enabled.ToString(), form.ToolStripMenuItem4.Enabled.ToString(), form.ToolStripMenuItem5.Enabled.ToString()})
+        Assert.Equal({"Start", "False", "True", "True", "True", "False"}, MenuState(form))
         form.ToolStripMenuItem4.PerformClick()
         Pump()
         Assert.Equal(3, Stored("Fax", "Start"))

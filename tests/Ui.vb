@@ -87,6 +87,13 @@ Module Ui
         Return list.Items.Cast(Of ListViewItem)().Single(Function(item) item.Text = text)
     End Function
 
+    ''' <summary>
+    ''' The status and startup-type columns of a row.
+    ''' </summary>
+    Function StatusAndType(ByVal list As ListView, ByVal text As String) As String()
+        Return {Row(list, text).SubItems(1).Text, Row(list, text).SubItems(2).Text}
+    End Function
+
     Sub SelectRow(ByVal list As ListView, ByVal text As String)
         list.SelectedItems.Clear()
         Row(list, text).Selected = True
