@@ -82,6 +82,19 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
+    Public Sub ApplyingAfterSortingByAColumnListsEveryRowInThatOrder()
+        Dim form As Form1 = Shown()
+        Dim count As Integer = form.Panelara.Items.Count
+        GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Panelara, {New ColumnClickEventArgs(2)})
+        Open(form, "KryptonLinkLabel14", Profile("Fax-->Manual"))
+        Dim messages As List(Of String) = Answering(Sub() Click(My.MyProject.Forms.Dialog1.KryptonButton1))
+        Assert.Equal({"Profile ' Mine.mzs' applied successfully!"}, messages)
+        Dim types As String() = form.Panelara.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(2).Text).ToArray()
+        Assert.Equal(count, types.Length)
+        Assert.Equal(types.OrderBy(Function(t) t, StringComparer.Ordinal), types)
+    End Sub
+
+    <Fact>
     Public Sub OptimizeOffersTopPerformanceReadyToApply()
         Dim form As Form1 = Shown()
         Click(form.KryptonLinkLabel7)

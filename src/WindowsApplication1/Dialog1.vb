@@ -27,6 +27,8 @@ Public Class Dialog1
         Me.Enabled = True
 
         Dialog2.Close()
+        ' ReadSvcs replaces this sorter with one on Form1's sort column.
+        Form1.Panelara.ListViewItemSorter = New Form1.ListViewSorter(0, Form1.ListViewSorter.EnumSortOrder.Ascending)
         Form1.ReadSvcs()
     End Sub
 

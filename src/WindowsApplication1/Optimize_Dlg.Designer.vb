@@ -56,6 +56,7 @@ Partial Class Optimize_Dlg
         '
         'KryptonLabel2
         '
+        Me.KryptonLabel2.AutoSize = False
         Me.KryptonLabel2.Location = New System.Drawing.Point(16, 44)
         Me.KryptonLabel2.Name = "KryptonLabel2"
         Me.KryptonLabel2.Size = New System.Drawing.Size(398, 40)
