@@ -85,7 +85,7 @@ Public Class ProfileTests
     Public Sub ApplyingAfterSortingByAColumnListsEveryRowInThatOrder()
         Dim form As Form1 = Shown()
         Dim count As Integer = form.Panelara.Items.Count
-        GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Panelara, {New ColumnClickEventArgs(2)})
+        ClickColumn(form.Panelara, 2)
         Open(form, "KryptonLinkLabel14", Profile("Fax-->Manual"))
         Dim messages As List(Of String) = Answering(Sub() Click(My.MyProject.Forms.Dialog1.KryptonButton1))
         Assert.Equal({"Profile ' Mine.mzs' applied successfully!"}, messages)

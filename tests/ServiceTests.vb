@@ -127,7 +127,7 @@ Public Class ServiceTests
     <Fact>
     Public Sub SortColumnIsKeptAfterRefresh()
         Dim form As Form1 = Shown()
-        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.Panelara, {New ColumnClickEventArgs(1)})
+        ClickColumn(form.Panelara, 1)
         Click(form.KryptonLinkLabel1)
         Dim statuses As String() = form.Panelara.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text).ToArray()
         Assert.Equal(statuses.OrderBy(Function(s) s, StringComparer.Ordinal), statuses)

@@ -69,6 +69,10 @@ Module Ui
         Pump()
     End Sub
 
+    Sub ClickColumn(ByVal list As ListView, ByVal column As Integer)
+        GetType(ListView).GetMethod("OnColumnClick", Hidden).Invoke(list, {New ColumnClickEventArgs(column)})
+    End Sub
+
     ''' <summary>
     ''' A private member of the object's class or of a base class.
     ''' </summary>
