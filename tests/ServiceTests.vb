@@ -40,7 +40,7 @@ Public Class ServiceTests
         Assert.Equal(9, form.Panelara.Items.Count)
         Assert.DoesNotContain(form.Panelara.Items.Cast(Of ListViewItem)(), Function(r) r.Text = "TCP/IP Protocol Driver")
         Dim spooler As String() = Texts(Row(form.Panelara, "Print Spooler"))
-        Assert.Equal({"Print Spooler", "Running", "Automatic", Environment.SystemDirectory & "\System32\spoolsv.exe"}, spooler.Take(4))
+        Assert.Equal({"Print Spooler", "Running", "Automatic", Environment.GetFolderPath(Environment.SpecialFolder.Windows) & "\System32\spoolsv.exe"}, spooler.Take(4))
         Assert.Equal("Spooler", spooler(4), ignoreCase:=True)
         Assert.Equal({"Loads files to memory for later printing.", "Remote Procedure Call (RPC)"}, spooler.Skip(5))
         Dim acme As String() = Texts(Row(form.Panelara, "Acme Backup Agent"))
@@ -165,7 +165,7 @@ Public Class ServiceTests
     <Fact>
     Public Sub PathCleaningExpandsSystemRootAndThrowsOnAMissingPath()
         Dim clean As MethodInfo = GetType(Form1).GetMethod("Tropopoiisi", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Assert.Equal(Environment.SystemDirectory & "\drivers\a.sys", clean.Invoke(New Form1(), {"%systemroot%\drivers\a.sys"}))
+        Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.Windows) & "\drivers\a.sys", clean.Invoke(New Form1(), {"%systemroot%\drivers\a.sys"}))
         Dim thrown As TargetInvocationException = Assert.Throws(Of TargetInvocationException)(Function() clean.Invoke(New Form1(), {Nothing}))
         Assert.IsType(Of NullReferenceException)(thrown.InnerException)
     End Sub

@@ -86,10 +86,10 @@ Public Class Main
         End Try
         Try
             ' WMI is queried below, so the WMI service is started first. If it already runs, Start
-            ' throws and the error is ignored. WaitForStatus has no timeout.
+            ' throws and the error is ignored. WaitForStatus gives up after 30 seconds.
             Dim sc As New ServiceController("winmgmt")
             sc.Start()
-            sc.WaitForStatus(ServiceControllerStatus.Running)
+            sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
         Catch
         End Try
         Dim objWMIService As WbemScripting.SWbemObject
@@ -309,9 +309,9 @@ Public Class Main
         Disable_Start()
     End Sub
     Private Sub KryptonLinkLabel8_Optimize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonLinkLabel8.LinkClicked
-        ' Keeps only the first character of the version text, e.g. "6.1.7601" gives 6. Optimize
-        ' needs 6 or later; older systems get Lang_Error(5).
-        Dim WinVers As Integer = My.Computer.Info.OSVersion.Remove(1)
+        ' Keeps the version text up to its first dot, e.g. "6.1.7601" gives 6 and "10.0.19045"
+        ' gives 10. Optimize needs 6 or later; older systems get Lang_Error(5).
+        Dim WinVers As Integer = My.Computer.Info.OSVersion.Split("."c)(0)
         If WinVers < 6 Then
             KryptonMessageBox.Show(Lang_Error(5), "Gartalin Services Manager", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -340,12 +340,14 @@ Public Class Main
     Private Sub Start_Service()
         Try
             If Not String.IsNullOrEmpty(ListView1.SelectedItems.Item(0).Text) Then
-                Dim scx As New ServiceController(Me.ListView1.SelectedItems.Item(0).SubItems(4).Text)
-                scx.Start()
-                ' WaitForStatus has no timeout, so the window stays blocked until the service
-                ' reports Running. Start throws into the catch when the service cannot be started.
-                scx.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
-                Me.ListView1.SelectedItems.Item(0).SubItems(1).Text = scx.Status.ToString
+                Using scx As New ServiceController(Me.ListView1.SelectedItems.Item(0).SubItems(4).Text)
+                    scx.Start()
+                    ' The window is blocked for at most 30 seconds while the service starts. Start
+                    ' throws into the catch when the service cannot be started, and WaitForStatus
+                    ' when it has not reported Running by then.
+                    scx.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
+                    Me.ListView1.SelectedItems.Item(0).SubItems(1).Text = scx.Status.ToString
+                End Using
             End If
         Catch
             KryptonMessageBox.Show(Lang_Error(2), "Gartalin Services Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -354,17 +356,18 @@ Public Class Main
     Private Sub Stop_Service()
         Try
             If Not String.IsNullOrEmpty(ListView1.SelectedItems.Item(0).Text) Then
-                Dim scx As New ServiceController(Me.ListView1.SelectedItems.Item(0).SubItems(4).Text)
-                ' A service that refuses stop requests gets the same Lang_Error(3) message as a
-                ' failed stop.
-                If scx.CanStop = False Then
-                    KryptonMessageBox.Show(Lang_Error(3), "Gartalin Services Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Exit Sub
-                End If
-                scx.Stop()
-                ' Blocks without a timeout until the service reports Stopped.
-                scx.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
-                Me.ListView1.SelectedItems.Item(0).SubItems(1).Text = scx.Status.ToString
+                Using scx As New ServiceController(Me.ListView1.SelectedItems.Item(0).SubItems(4).Text)
+                    ' A service that refuses stop requests gets the same Lang_Error(3) message as a
+                    ' failed stop.
+                    If scx.CanStop = False Then
+                        KryptonMessageBox.Show(Lang_Error(3), "Gartalin Services Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
+                    scx.Stop()
+                    ' Blocks for at most 30 seconds until the service reports Stopped.
+                    scx.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
+                    Me.ListView1.SelectedItems.Item(0).SubItems(1).Text = scx.Status.ToString
+                End Using
             End If
         Catch
             KryptonMessageBox.Show(Lang_Error(3), "Gartalin Services Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -425,8 +428,9 @@ Public Class Main
     End Sub
     Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
         ' The updater gets the product name, version and current language as arguments, each
-        ' prefixed by "-". Shell waits, so this window is blocked until the updater exits.
-        Shell(System.Windows.Forms.Application.StartupPath & "\MzUltimateToolsUpdater.exe -" & Application.ProductName & " -" & Application.ProductVersion & " -" & _Languuage_, vbHide, True)
+        ' prefixed by "-". Shell waits, so this window is blocked until the updater exits. The path is
+        ' quoted, so a folder name with a space is not cut at that space.
+        Shell("""" & System.Windows.Forms.Application.StartupPath & "\MzUltimateToolsUpdater.exe"" -" & Application.ProductName & " -" & Application.ProductVersion & " -" & _Languuage_, vbHide, True)
     End Sub
 
     '--Themes--'
@@ -681,26 +685,32 @@ Public Class Main
 
     Private Sub SaveDialogProfile() Handles SaveFileDialog1.FileOk
         ' CreateText overwrites an existing file. Every listed service is written, in the current
-        ' list order.
-        Using writer As System.IO.StreamWriter = System.IO.File.CreateText(SaveFileDialog1.FileName)
-            'PLACE IN ORDER
-            '1- SERVICES REGISTRY NAME (Xsub.item(4))
-            '2- NUMBER (MANUAL, AUTOMATIC, ETC...)
-            For Each item As ListViewItem In ListView1.Items
-                ' The profile numbers differ from the registry Start values. Registry 4, 3, 2, and
-                ' 2 with DelayedAutoStart 1 become 0, 1, 2 and 3 here. Any column text that
-                ' matches none of the four status strings, including an empty one, is written as
-                ' 1.
-                Dim ItemNumber As Integer = 1 'Default: Manual
-                ' These comparisons use the status strings of the language loaded now. They match
-                ' the column only because a language change reloads the list.
-                If item.SubItems(2).Text = status(4) Then ItemNumber = 0 'Sets Disabled
-                If item.SubItems(2).Text = status(3) Then ItemNumber = 1 'Sets Manual
-                If item.SubItems(2).Text = status(1) Then ItemNumber = 2 'Sets Automatic
-                If item.SubItems(2).Text = status(2) Then ItemNumber = 3 'Sets Automatic (Delayed Start)
-                writer.WriteLine(item.SubItems(4).Text & "-->" & ItemNumber)
-            Next
-        End Using
+        ' list order. A file that can't be written gives the system's message, as the language
+        ' file has none for it.
+        Try
+            Using writer As System.IO.StreamWriter = System.IO.File.CreateText(SaveFileDialog1.FileName)
+                'PLACE IN ORDER
+                '1- SERVICES REGISTRY NAME (Xsub.item(4))
+                '2- NUMBER (MANUAL, AUTOMATIC, ETC...)
+                For Each item As ListViewItem In ListView1.Items
+                    ' The profile numbers differ from the registry Start values. Registry 4, 3, 2, and
+                    ' 2 with DelayedAutoStart 1 become 0, 1, 2 and 3 here. Any column text that
+                    ' matches none of the four status strings, including an empty one, is written as
+                    ' 1.
+                    Dim ItemNumber As Integer = 1 'Default: Manual
+                    ' These comparisons use the status strings of the language loaded now. They match
+                    ' the column only because a language change reloads the list.
+                    If item.SubItems(2).Text = status(4) Then ItemNumber = 0 'Sets Disabled
+                    If item.SubItems(2).Text = status(3) Then ItemNumber = 1 'Sets Manual
+                    If item.SubItems(2).Text = status(1) Then ItemNumber = 2 'Sets Automatic
+                    If item.SubItems(2).Text = status(2) Then ItemNumber = 3 'Sets Automatic (Delayed Start)
+                    writer.WriteLine(item.SubItems(4).Text & "-->" & ItemNumber)
+                Next
+            End Using
+        Catch ex As Exception
+            KryptonMessageBox.Show(ex.Message, "Gartalin Services Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         '---Show results'
         KryptonMessageBox.Show(Lang_Major(3) & My.Computer.FileSystem.GetFileInfo(SaveFileDialog1.FileName).Name & Lang_Major(4), "Gartalin Services Manager", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

@@ -4,7 +4,7 @@ Namespace WindowsApplication1
 Partial Public Class Form1
 
     ''' <summary>
-    ''' Snapshot from GetServices, replaced on every refresh.
+    ''' Snapshot from GetServices, disposed and replaced on every refresh.
     ''' </summary>
     Dim ListSvcs() As System.ServiceProcess.ServiceController
     ''' <summary>
@@ -73,6 +73,7 @@ Partial Public Class Form1
     Sub ReadSvcs()
         ' GetServices returns Win32 services, not drivers. The array is a snapshot, so later
         ' status changes show only after another refresh.
+        If ListSvcs IsNot Nothing Then Array.ForEach(ListSvcs, Sub(s) s.Dispose())
         ListSvcs = ServiceController.GetServices
         ' Clearing also drops the selection, which is why the detail boxes and task links are
         ' reset after the loop.
@@ -222,11 +223,11 @@ Partial Public Class Form1
         End Try
 
         Try
-            ' Matches only this lowercase spelling. The replacement is
-            ' Environment.SystemDirectory, which is the System32 folder path.
+            ' Matches only this lowercase spelling. The replacement is the Windows folder path, the
+            ' value of SystemRoot.
             aresult = onomaarxeiouV.Contains("%systemroot%")
             If aresult = True Then
-                Dim path = System.Environment.SystemDirectory
+                Dim path = System.Environment.GetFolderPath(Environment.SpecialFolder.Windows)
                 onomaarxeiouV = onomaarxeiouV.Replace("%systemroot%", path)
             End If
         Catch
@@ -1029,15 +1030,17 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Starts the service named in column 4. WaitForStatus has no timeout, so it blocks the UI
-    ''' thread until the service reports Running. On any failure the row keeps its old status text
-    ''' and only "Error." is shown. Ckicarw runs afterwards on both paths to refresh the links.
+    ''' Starts the service named in column 4. WaitForStatus blocks the UI thread until the service
+    ''' reports Running, for at most 30 seconds. On any failure, a timeout included, the row keeps
+    ''' its old status text and only "Error." is shown. Ckicarw runs afterwards on both paths to
+    ''' refresh the links.
     ''' </summary>
     Private Sub ServStr()
         Try
-            Dim sc As New ServiceController(Panelara.SelectedItems(0).SubItems(4).Text)
-            sc.Start()
-            sc.WaitForStatus(ServiceControllerStatus.Running)
+            Using sc As New ServiceController(Panelara.SelectedItems(0).SubItems(4).Text)
+                sc.Start()
+                sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
+            End Using
             ' The literal must match the Status.ToString text written by ReadSvcs, since Ckicarw
             ' compares the same strings.
             Panelara.SelectedItems(0).SubItems(1).Text = "Running"
@@ -1049,12 +1052,13 @@ Partial Public Class Form1
 
     Private Sub ServSto()
         Try
-            Dim sc As New ServiceController(Panelara.SelectedItems(0).SubItems(4).Text)
-            ' Stop also stops running services that depend on this one; their rows keep their old
-            ' status text until the next refresh.
-            sc.Stop()
-            ' Blocks the UI thread, with no timeout, until the service reports Stopped.
-            sc.WaitForStatus(ServiceControllerStatus.Stopped)
+            Using sc As New ServiceController(Panelara.SelectedItems(0).SubItems(4).Text)
+                ' Stop also stops running services that depend on this one; their rows keep their
+                ' old status text until the next refresh.
+                sc.Stop()
+                ' Blocks the UI thread, for at most 30 seconds, until the service reports Stopped.
+                sc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
+            End Using
             Panelara.SelectedItems(0).SubItems(1).Text = "Stopped"
         Catch
             MsgBox("Error.")
@@ -1389,6 +1393,8 @@ Partial Public Class Form1
     ''' </summary>
     Friend Sub OpenProfile(ByVal selectedFileName As String)
         Try
+            ' An earlier profile still shown in Dialog1 is replaced, not added to.
+            Dialog1.KryptonListBox1.Items.Clear()
             Dim lines As String() = System.IO.File.ReadAllLines(selectedFileName)
             For Each line As String In lines
                 ' A line without "-->", including a blank line, gives -1, and Remove(-1) throws.
@@ -1431,14 +1437,19 @@ Partial Public Class Form1
 
         ' CreateText replaces any existing file. It writes one line per list row, in the current
         ' sort order, pairing column 0 with the startup type in column 2. This is the format
-        ' OpenFileDialog1_FileOk splits on "-->".
-        Using sw As System.IO.StreamWriter = System.IO.File.CreateText(SaveFileDialog1.FileName)
-            For Each item As ListViewItem In Panelara.Items
-                ' A row with fewer than three columns throws here. The exception leaves this
-                ' handler after the Using block closes the partly written file.
-                sw.WriteLine(item.Text & "-->" & item.SubItems(2).Text)
-            Next
-        End Using
+        ' OpenFileDialog1_FileOk splits on "-->". A file that can't be written gives "Error.".
+        Try
+            Using sw As System.IO.StreamWriter = System.IO.File.CreateText(SaveFileDialog1.FileName)
+                For Each item As ListViewItem In Panelara.Items
+                    ' A row with fewer than three columns throws here. The Using block closes the
+                    ' partly written file and "Error." is shown.
+                    sw.WriteLine(item.Text & "-->" & item.SubItems(2).Text)
+                Next
+            End Using
+        Catch
+            MsgBox("Error.")
+            Exit Sub
+        End Try
         MsgBox("Profile '" & My.Computer.FileSystem.GetFileInfo(SaveFileDialog1.FileName).Name & "' created successfully!", MsgBoxStyle.Information, "Gartalin Services Manager")
 
     End Sub

@@ -140,12 +140,22 @@ Namespace System.ServiceProcess
         End Sub
 
         ''' <summary>
-        ''' Returns once the service has the status; like Windows' it has no timeout.
+        ''' Returns once the service has the status, or throws TimeoutException when the time runs out first.
         ''' </summary>
-        Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus)
+        Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus, ByVal timeout As TimeSpan)
+            Dim deadline As Date = Date.UtcNow + timeout
             While Status <> desiredStatus
+                If Date.UtcNow >= deadline Then Throw New TimeoutException("Service " & name & " did not reach the status " & desiredStatus.ToString() & " in time.")
                 Threading.Thread.Sleep(250)
             End While
+        End Sub
+    End Class
+
+    Public Class TimeoutException
+        Inherits SystemException
+
+        Public Sub New(ByVal message As String)
+            MyBase.New(message)
         End Sub
     End Class
 
