@@ -75,21 +75,21 @@ Public Class ProfileTests
         Assert.Equal("False False 3/5", during)
         Assert.True(dialog.IsDisposed)
         Assert.True(form.Enabled)
-        Assert.Equal({"Running", "Automatic"}, StatusAndType(form.Panelara, "Application Experience"))
-        Assert.Equal({"Stopped", "Disabled"}, StatusAndType(form.Panelara, "Print Spooler"))
-        Assert.Equal({"Running", "Manual"}, StatusAndType(form.Panelara, "Acme Backup Agent"))
+        Assert.Equal({"Running", "Automatic"}, StatusAndType(form.ListView1, "Application Experience"))
+        Assert.Equal({"Stopped", "Disabled"}, StatusAndType(form.ListView1, "Print Spooler"))
+        Assert.Equal({"Running", "Manual"}, StatusAndType(form.ListView1, "Acme Backup Agent"))
         Assert.Equal(4, Stored("Spooler", "Start"))
     End Sub
 
     <Fact>
     Public Sub ApplyingAfterSortingByAColumnListsEveryRowInThatOrder()
         Dim form As Form1 = Shown()
-        Dim count As Integer = form.Panelara.Items.Count
-        ClickColumn(form.Panelara, 2)
+        Dim count As Integer = form.ListView1.Items.Count
+        ClickColumn(form.ListView1, 2)
         Open(form, "KryptonLinkLabel14", Profile("Fax-->Manual"))
         Dim messages As List(Of String) = Answering(Sub() Click(My.MyProject.Forms.Dialog1.KryptonButton1))
         Assert.Equal({"Profile ' Mine.mzs' applied successfully!"}, messages)
-        Dim types As String() = form.Panelara.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(2).Text).ToArray()
+        Dim types As String() = form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(2).Text).ToArray()
         Assert.Equal(count, types.Length)
         Assert.Equal(types.OrderBy(Function(t) t, StringComparer.Ordinal), types)
     End Sub
@@ -109,7 +109,7 @@ Public Class ProfileTests
         Assert.True(dialog.KryptonCheckBox1.Visible)
         Answering(Sub() Click(dialog.KryptonButton1))
         Assert.Equal({4, 1}, {Stored("TabletInputService", "Start"), Stored("TabletInputService", "Status")})
-        Assert.Equal("Disabled", Row(form.Panelara, "Certificate Propagation").SubItems(2).Text)
+        Assert.Equal("Disabled", Row(form.ListView1, "Certificate Propagation").SubItems(2).Text)
     End Sub
 
     <Fact>
@@ -150,10 +150,10 @@ Public Class ProfileTests
     Public Sub AnUnknownDisplayNameIsLeftAlone()
         Dim form As Form1 = Shown()
         form.OpenProfile(Profile("No Such Service-->Disabled", "Fax-->Sometimes"))
-        Dim before As String = String.Join(",", form.Panelara.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text & r.SubItems(1).Text & r.SubItems(2).Text))
+        Dim before As String = String.Join(",", form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text & r.SubItems(1).Text & r.SubItems(2).Text))
         Dim messages As List(Of String) = Answering(Sub() Click(My.MyProject.Forms.Dialog1.KryptonButton1))
         Assert.Equal({"Profile ' Mine.mzs' applied successfully!"}, messages)
-        Assert.Equal(before, String.Join(",", form.Panelara.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text & r.SubItems(1).Text & r.SubItems(2).Text)))
+        Assert.Equal(before, String.Join(",", form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text & r.SubItems(1).Text & r.SubItems(2).Text)))
         Assert.Equal(4, Stored("Fax", "Start"))
     End Sub
 End Class

@@ -30,20 +30,20 @@ Public Class ServiceTests
     End Function
 
     Private Shared Sub OpenMenu(ByVal form As Form1)
-        form.ContextMenuStrip1.Show(form.Panelara, Drawing.Point.Empty)
+        form.ContextMenuStrip1.Show(form.ListView1, Drawing.Point.Empty)
         Pump()
     End Sub
 
     <Fact>
     Public Sub ListsEveryWin32ServiceWithItsColumns()
         Dim form As Form1 = Shown()
-        Assert.Equal(9, form.Panelara.Items.Count)
-        Assert.DoesNotContain(form.Panelara.Items.Cast(Of ListViewItem)(), Function(r) r.Text = "TCP/IP Protocol Driver")
-        Dim spooler As String() = Texts(Row(form.Panelara, "Print Spooler"))
+        Assert.Equal(9, form.ListView1.Items.Count)
+        Assert.DoesNotContain(form.ListView1.Items.Cast(Of ListViewItem)(), Function(r) r.Text = "TCP/IP Protocol Driver")
+        Dim spooler As String() = Texts(Row(form.ListView1, "Print Spooler"))
         Assert.Equal({"Print Spooler", "Running", "Automatic", Environment.GetFolderPath(Environment.SpecialFolder.Windows) & "\System32\spoolsv.exe"}, spooler.Take(4))
         Assert.Equal("Spooler", spooler(4), ignoreCase:=True)
         Assert.Equal({"Loads files to memory for later printing.", "Remote Procedure Call (RPC)"}, spooler.Skip(5))
-        Dim acme As String() = Texts(Row(form.Panelara, "Acme Backup Agent"))
+        Dim acme As String() = Texts(Row(form.ListView1, "Acme Backup Agent"))
         Assert.Equal({"Stopped", "Manual", "C:\Program Files\Acme Backup\agent.exe"}, acme.Skip(1).Take(3))
         Assert.Equal({"Backs up the Documents folder every night.", "None"}, acme.Skip(5))
     End Sub
@@ -51,14 +51,14 @@ Public Class ServiceTests
     <Fact>
     Public Sub SelectingARowByClickOrArrowKeyShowsItsDetailsAndAllowedTasks()
         Dim form As Form1 = Shown()
-        SelectRow(form.Panelara, "Fax")
+        SelectRow(form.ListView1, "Fax")
         Assert.StartsWith("Enables you to send and receive faxes", form.kryptonrichtextbox1.Text)
         Assert.Contains("Print Spooler", form.kryptonrichtextbox2.Text)
         Assert.Equal("4 5 10", EnabledLinks(form))
 
-        form.Panelara.SelectedItems.Clear()
-        Row(form.Panelara, "Print Spooler").Selected = True
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.Panelara, {New KeyEventArgs(Keys.Down)})
+        form.ListView1.SelectedItems.Clear()
+        Row(form.ListView1, "Print Spooler").Selected = True
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.ListView1, {New KeyEventArgs(Keys.Down)})
         Assert.Equal("Loads files to memory for later printing.", form.kryptonrichtextbox1.Text)
         Assert.Equal("3 5 6 10", EnabledLinks(form))
     End Sub
@@ -68,21 +68,21 @@ Public Class ServiceTests
         Dim form As Form1 = Shown()
         Call New ServiceController("AcmeBackup").Start()
         Click(form.KryptonLinkLabel1)
-        Assert.Equal("Running", Row(form.Panelara, "Acme Backup Agent").SubItems(1).Text)
+        Assert.Equal("Running", Row(form.ListView1, "Acme Backup Agent").SubItems(1).Text)
         Assert.Equal("", EnabledLinks(form))
 
         Call New ServiceController("AcmeBackup").Stop()
         form.ToolStripMenuItem1.PerformClick()
         Pump()
-        Assert.Equal("Stopped", Row(form.Panelara, "Acme Backup Agent").SubItems(1).Text)
+        Assert.Equal("Stopped", Row(form.ListView1, "Acme Backup Agent").SubItems(1).Text)
     End Sub
 
     <Fact>
     Public Sub StartLinkStartsTheSelectedService()
         Dim form As Form1 = Shown()
-        SelectRow(form.Panelara, "Application Experience")
+        SelectRow(form.ListView1, "Application Experience")
         Click(form.KryptonLinkLabel2)
-        Assert.Equal("Running", Row(form.Panelara, "Application Experience").SubItems(1).Text)
+        Assert.Equal("Running", Row(form.ListView1, "Application Experience").SubItems(1).Text)
         Assert.Equal(4, Stored("AeLookupSvc", "Status"))
         Assert.Equal("3 4 6 10", EnabledLinks(form))
     End Sub
@@ -94,17 +94,17 @@ Public Class ServiceTests
     <Fact>
     Public Sub MenuToggleStopsTheServiceAndItsRunningDependents()
         Dim form As Form1 = Shown()
-        SelectRow(form.Panelara, "Remote Procedure Call (RPC)")
+        SelectRow(form.ListView1, "Remote Procedure Call (RPC)")
         OpenMenu(form)
         Assert.Equal("Stop", form.ToolStripMenuItem2.Text)
         form.ToolStripMenuItem2.PerformClick()
         Pump()
-        Assert.Equal("Stopped", Row(form.Panelara, "Remote Procedure Call (RPC)").SubItems(1).Text)
+        Assert.Equal("Stopped", Row(form.ListView1, "Remote Procedure Call (RPC)").SubItems(1).Text)
         For Each service As String In {"RpcSs", "Spooler", "wuauserv", "winmgmt", "TabletInputService"}
             Assert.Equal(1, Stored(service, "Status"))
         Next
         Click(form.KryptonLinkLabel1)
-        Assert.Equal("Stopped", Row(form.Panelara, "Print Spooler").SubItems(1).Text)
+        Assert.Equal("Stopped", Row(form.ListView1, "Print Spooler").SubItems(1).Text)
     End Sub
 
     <Theory>
@@ -114,22 +114,22 @@ Public Class ServiceTests
     <InlineData("Print Spooler", "KryptonLinkLabel10", 2, 1, "Automatic (Delayed)")>
     Public Sub StartupTypeLinksSetTheTypeThroughSc(ByVal service As String, ByVal link As String, ByVal start As Integer, ByVal delayed As Integer, ByVal shown As String)
         Dim form As Form1 = Ui.Shown()
-        SelectRow(form.Panelara, service)
-        Dim key As String = Row(form.Panelara, service).SubItems(4).Text
+        SelectRow(form.ListView1, service)
+        Dim key As String = Row(form.ListView1, service).SubItems(4).Text
         Click(DirectCast(Member(form, link), Control))
-        Assert.Equal(shown, Row(form.Panelara, service).SubItems(2).Text)
+        Assert.Equal(shown, Row(form.ListView1, service).SubItems(2).Text)
         Assert.Equal(start, Stored(key, "Start"))
         Assert.Equal(delayed, Stored(key, "DelayedAutoStart"))
         Click(form.KryptonLinkLabel1)
-        Assert.Equal(shown, Row(form.Panelara, service).SubItems(2).Text)
+        Assert.Equal(shown, Row(form.ListView1, service).SubItems(2).Text)
     End Sub
 
     <Fact>
     Public Sub SortColumnIsKeptAfterRefresh()
         Dim form As Form1 = Shown()
-        ClickColumn(form.Panelara, 1)
+        ClickColumn(form.ListView1, 1)
         Click(form.KryptonLinkLabel1)
-        Dim statuses As String() = form.Panelara.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text).ToArray()
+        Dim statuses As String() = form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text).ToArray()
         Assert.Equal(statuses.OrderBy(Function(s) s, StringComparer.Ordinal), statuses)
         Assert.Equal("Running", statuses(0))
     End Sub
@@ -137,12 +137,12 @@ Public Class ServiceTests
     <Fact>
     Public Sub ContextMenuMirrorsTheLinksWhenItOpens()
         Dim form As Form1 = Shown()
-        SelectRow(form.Panelara, "Print Spooler")
+        SelectRow(form.ListView1, "Print Spooler")
         OpenMenu(form)
         Assert.Equal({"Stop", "True", "False", "True", "True", "True"}, MenuState(form))
         form.ContextMenuStrip1.Close()
 
-        SelectRow(form.Panelara, "Fax")
+        SelectRow(form.ListView1, "Fax")
         OpenMenu(form)
         Assert.Equal({"Start", "False", "True", "True", "True", "False"}, MenuState(form))
         form.ToolStripMenuItem4.PerformClick()
@@ -182,7 +182,7 @@ Public Class ServiceTests
     Public Sub StartupTypeColumnFollowsStartAndDelayedAutoStart(ByVal start As Integer, ByVal delayed As Integer, ByVal column As String)
         Store("AcmeBackup", "Start", start)
         Store("AcmeBackup", "DelayedAutoStart", delayed)
-        Assert.Equal(column, Row(Shown().Panelara, "Acme Backup Agent").SubItems(2).Text)
+        Assert.Equal(column, Row(Shown().ListView1, "Acme Backup Agent").SubItems(2).Text)
     End Sub
 
     <Theory>
@@ -196,10 +196,10 @@ Public Class ServiceTests
     <InlineData("Automatic (Delayed)", "Stopped", "2 4 5 6")>
     Public Sub TaskLinksFollowTheRowsTypeAndStatus(ByVal type As String, ByVal status As String, ByVal enabled As String)
         Dim form As Form1 = Shown()
-        Dim item As ListViewItem = Row(form.Panelara, "Acme Backup Agent")
+        Dim item As ListViewItem = Row(form.ListView1, "Acme Backup Agent")
         item.SubItems(1).Text = status
         item.SubItems(2).Text = type
-        SelectRow(form.Panelara, "Acme Backup Agent")
+        SelectRow(form.ListView1, "Acme Backup Agent")
         Assert.Equal(enabled, EnabledLinks(form))
     End Sub
 
@@ -209,10 +209,10 @@ Public Class ServiceTests
     <Fact>
     Public Sub StartingADisabledServiceSaysError()
         Dim form As Form1 = Shown()
-        SelectRow(form.Panelara, "Application Experience")
+        SelectRow(form.ListView1, "Application Experience")
         Store("AeLookupSvc", "Start", 4)
         Assert.Equal({"Error."}, Answering(Sub() Click(form.KryptonLinkLabel2)))
-        Assert.Equal("Stopped", Row(form.Panelara, "Application Experience").SubItems(1).Text)
+        Assert.Equal("Stopped", Row(form.ListView1, "Application Experience").SubItems(1).Text)
         Assert.Equal(1, Stored("AeLookupSvc", "Status"))
     End Sub
 End Class

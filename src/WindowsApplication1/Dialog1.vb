@@ -28,7 +28,7 @@ Public Class Dialog1
 
         Dialog2.Close()
         ' ReadSvcs replaces this sorter with one on Form1's sort column.
-        Form1.Panelara.ListViewItemSorter = New Form1.ListViewSorter(0, Form1.ListViewSorter.EnumSortOrder.Ascending)
+        Form1.ListView1.ListViewItemSorter = New Form1.ListViewSorter(0, Form1.ListViewSorter.EnumSortOrder.Ascending)
         Form1.ReadSvcs()
     End Sub
 

@@ -26,10 +26,10 @@ Partial Class Form1
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
-        Me.Panelara = New System.Windows.Forms.ListView()
+        Me.ListView1 = New System.Windows.Forms.ListView()
         Me.lchCaptions = New System.Windows.Forms.ColumnHeader()
-        Me.Names = New System.Windows.Forms.ColumnHeader()
-        Me.State = New System.Windows.Forms.ColumnHeader()
+        Me.StatusColumn = New System.Windows.Forms.ColumnHeader()
+        Me.StartupTypeColumn = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -94,42 +94,42 @@ Partial Class Form1
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         Me.ImageList1.Images.SetKeyName(0, "Drop.png")
         '
-        'Panelara
+        'ListView1
         '
-        Me.Panelara.Activation = System.Windows.Forms.ItemActivation.OneClick
-        Me.Panelara.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.ListView1.Activation = System.Windows.Forms.ItemActivation.OneClick
+        Me.ListView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panelara.BackColor = System.Drawing.SystemColors.Window
-        Me.Panelara.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.lchCaptions, Me.Names, Me.State, Me.ColumnHeader1})
-        Me.Panelara.ContextMenuStrip = Me.ContextMenuStrip1
-        Me.Panelara.FullRowSelect = True
-        Me.Panelara.Location = New System.Drawing.Point(191, 60)
-        Me.Panelara.MultiSelect = False
-        Me.Panelara.Name = "Panelara"
-        Me.Panelara.Size = New System.Drawing.Size(662, 417)
-        Me.Panelara.SmallImageList = Me.ImageList1
-        Me.Panelara.Sorting = System.Windows.Forms.SortOrder.Ascending
-        Me.Panelara.TabIndex = 12
-        Me.Panelara.UseCompatibleStateImageBehavior = False
-        Me.Panelara.View = System.Windows.Forms.View.Details
+        Me.ListView1.BackColor = System.Drawing.SystemColors.Window
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.lchCaptions, Me.StatusColumn, Me.StartupTypeColumn, Me.ColumnHeader1})
+        Me.ListView1.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.Location = New System.Drawing.Point(191, 60)
+        Me.ListView1.MultiSelect = False
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(662, 417)
+        Me.ListView1.SmallImageList = Me.ImageList1
+        Me.ListView1.Sorting = System.Windows.Forms.SortOrder.Ascending
+        Me.ListView1.TabIndex = 12
+        Me.ListView1.UseCompatibleStateImageBehavior = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
         '
         'lchCaptions
         '
         Me.lchCaptions.Text = "Service"
         Me.lchCaptions.Width = 175
         '
-        'Names
+        'StatusColumn
         '
-        Me.Names.Text = "Status"
-        Me.Names.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.Names.Width = 114
+        Me.StatusColumn.Text = "Status"
+        Me.StatusColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.StatusColumn.Width = 114
         '
-        'State
+        'StartupTypeColumn
         '
-        Me.State.Text = "StartUp Type"
-        Me.State.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.State.Width = 135
+        Me.StartupTypeColumn.Text = "StartUp Type"
+        Me.StartupTypeColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.StartupTypeColumn.Width = 135
         '
         'ColumnHeader1
         '
@@ -457,7 +457,7 @@ Partial Class Form1
         '
         Me.KryptonPanel2.Controls.Add(Me.KryptonHeaderGroup2)
         Me.KryptonPanel2.Controls.Add(Me.KryptonHeaderGroup1)
-        Me.KryptonPanel2.Controls.Add(Me.Panelara)
+        Me.KryptonPanel2.Controls.Add(Me.ListView1)
         Me.KryptonPanel2.Controls.Add(Me.Label2)
         Me.KryptonPanel2.Controls.Add(Me.Label1)
         Me.KryptonPanel2.Controls.Add(Me.kryptonrichtextbox1)
@@ -580,10 +580,10 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents Panelara As System.Windows.Forms.ListView
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents lchCaptions As System.Windows.Forms.ColumnHeader
-    Friend WithEvents Names As System.Windows.Forms.ColumnHeader
-    Friend WithEvents State As System.Windows.Forms.ColumnHeader
+    Friend WithEvents StatusColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents StartupTypeColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents kryptonrichtextbox1 As ComponentFactory.Krypton.Toolkit.KryptonRichTextBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip

@@ -68,7 +68,7 @@ Partial Public Class Form1
     ''' SubItems.Add calls here and in description sets the column indices every other method reads:
     ''' 0 display name, 1 status, 2 startup type, 3 ImagePath, 4 service name, 5 description, 6
     ''' dependencies. Adding, removing or reordering a column means changing ServStr, ServSto,
-    ''' Ckicarw, the sc config handlers and the profile writer together.
+    ''' CheckSelected, the sc config handlers and the profile writer together.
     ''' </summary>
     Sub ReadSvcs()
         ' GetServices returns Win32 services, not drivers. The array is a snapshot, so later
@@ -77,11 +77,11 @@ Partial Public Class Form1
         ListSvcs = ServiceController.GetServices
         ' Clearing also drops the selection, which is why the detail boxes and task links are
         ' reset after the loop.
-        Panelara.Items.Clear()
+        ListView1.Items.Clear()
 
-        Dim regValue As String
-        Dim regValue2 As String
-        Dim regValue4 As String
+        Dim delayedStart As String
+        Dim startType As String
+        Dim imagePath As String
 
         ' One Try wraps the whole loop, so the first failure stops it. Rows added so far stay, the
         ' rest are missing, and the message below is the only sign.
@@ -93,38 +93,38 @@ Partial Public Class Form1
                 ' GetValue returns the default only when the value is missing. If the key itself
                 ' is gone it returns Nothing, and Tropopoiisi then throws, ending the whole loop
                 ' through the Catch below.
-                regValue4 = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "ImagePath", "Unknown")
-                regValue4 = Tropopoiisi(regValue4)
+                imagePath = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "ImagePath", "Unknown")
+                imagePath = Tropopoiisi(imagePath)
 
                 ' Image index 0 is the single icon in ImageList1.
-                LVW = Panelara.Items.Add(SingleSvc.DisplayName, 0)
+                LVW = ListView1.Items.Add(SingleSvc.DisplayName, 0)
                 ' Status.ToString gives the enum name, for example "Running" or "StopPending".
-                ' Ckicarw compares against these exact strings.
+                ' CheckSelected compares against these exact strings.
                 LVW.SubItems.Add(SingleSvc.Status.ToString())
 
                 ' A missing Start value falls back to "2" and a missing DelayedAutoStart to "0",
                 ' so such a service shows as plain Automatic.
-                regValue2 = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "Start", "2")
-                regValue = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "DelayedAutoStart", "0")
+                startType = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "Start", "2")
+                delayedStart = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "DelayedAutoStart", "0")
 
                 ' Start values 2, 3 and 4 are the registry codes for automatic, demand and
                 ' disabled start. DelayedAutoStart 1 only counts together with Start 2. Any other
                 ' Start value adds no column here, so every later subitem of that row sits one
                 ' index lower. The comparisons rely on late-bound conversion of the registry
                 ' strings to numbers.
-                If regValue2 = 2 And regValue = 1 Then
+                If startType = 2 And delayedStart = 1 Then
                     LVW.SubItems.Add("Automatic (Delayed)")
-                ElseIf regValue2 = 2 Then
+                ElseIf startType = 2 Then
                     LVW.SubItems.Add("Automatic")
-                ElseIf regValue2 = 4 Then
+                ElseIf startType = 4 Then
                     LVW.SubItems.Add("Disabled")
-                ElseIf regValue2 = 3 Then
+                ElseIf startType = 3 Then
                     LVW.SubItems.Add("Manual")
                 End If
 
 10:
                 ' The path as Tropopoiisi cleaned it above.
-                LVW.SubItems.Add(regValue4)
+                LVW.SubItems.Add(imagePath)
                 ' Column 4 is the key name that ServiceController and sc config need. The display
                 ' name in column 0 can't be used for those calls.
                 LVW.SubItems.Add(SingleSvc.ServiceName) 'Sevicename
@@ -151,7 +151,7 @@ Partial Public Class Form1
         ' Re-applies the last clicked column, so a refresh keeps the user's sort column. The order
         ' is always ascending.
         Dim sorter As New ListViewSorter(sorteg, ListViewSorter.EnumSortOrder.Ascending)
-        Panelara.ListViewItemSorter = sorter
+        ListView1.ListViewItemSorter = sorter
 
 
     End Sub
@@ -245,12 +245,12 @@ Partial Public Class Form1
     ''' Adds exactly two subitems to the current row: description (column 5) and dependencies
     ''' (column 6). Known display names get fixed text. Matching is exact and case-sensitive, so
     ''' localized or renamed services fall through to the registry branch. Every branch has to keep
-    ''' adding two items, or Ckicarw's reads of columns 5 and 6 fail.
+    ''' adding two items, or CheckSelected's reads of columns 5 and 6 fail.
     ''' </summary>
     Private Sub description()
 
 
-        ' An exception here is swallowed and leaves the row short of one or both columns. Ckicarw
+        ' An exception here is swallowed and leaves the row short of one or both columns. CheckSelected
         ' then throws on that row, and its Catch reloads the list.
         Try
             If SingleSvc.DisplayName = "Application Experience" Then
@@ -1005,8 +1005,8 @@ Partial Public Class Form1
                 ' Falls back to the service's own registry Description, shown as stored; services
                 ' without one show "Unknown". The dependency column is always "None" in this
                 ' branch, not read from the system.
-                Dim regValue5 As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "Description", "Unknown")
-                LVW.SubItems.Add(regValue5)
+                Dim serviceDescription As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & SingleSvc.ServiceName, "Description", "Unknown")
+                LVW.SubItems.Add(serviceDescription)
                 LVW.SubItems.Add("None")
             End If
         Catch
@@ -1018,52 +1018,52 @@ Partial Public Class Form1
     ''' Bound to Click, so it runs only when an item is clicked. Keyboard moves are covered by the
     ''' key handlers.
     ''' </summary>
-    Private Sub Panelara_SelectedIndexChanged() Handles Panelara.Click
-        Call Ckicarw()
+    Private Sub ListView1_Click() Handles ListView1.Click
+        Call CheckSelected()
     End Sub
 
     Private Sub ToolStripButton2_Click() Handles KryptonLinkLabel1.Click
         ' ReadSvcs replaces this sorter with one on sorteg.
         Dim sorter As New ListViewSorter(0, ListViewSorter.EnumSortOrder.Ascending)
-        Panelara.ListViewItemSorter = sorter
+        ListView1.ListViewItemSorter = sorter
         Call ReadSvcs()
     End Sub
 
     ''' <summary>
     ''' Starts the service named in column 4. WaitForStatus blocks the UI thread until the service
     ''' reports Running, for at most 30 seconds. On any failure, a timeout included, the row keeps
-    ''' its old status text and only "Error." is shown. Ckicarw runs afterwards on both paths to
+    ''' its old status text and only "Error." is shown. CheckSelected runs afterwards on both paths to
     ''' refresh the links.
     ''' </summary>
     Private Sub ServStr()
         Try
-            Using sc As New ServiceController(Panelara.SelectedItems(0).SubItems(4).Text)
+            Using sc As New ServiceController(ListView1.SelectedItems(0).SubItems(4).Text)
                 sc.Start()
                 sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
             End Using
-            ' The literal must match the Status.ToString text written by ReadSvcs, since Ckicarw
+            ' The literal must match the Status.ToString text written by ReadSvcs, since CheckSelected
             ' compares the same strings.
-            Panelara.SelectedItems(0).SubItems(1).Text = "Running"
+            ListView1.SelectedItems(0).SubItems(1).Text = "Running"
         Catch
             MsgBox("Error.")
         End Try
-        Call Ckicarw()
+        Call CheckSelected()
     End Sub
 
     Private Sub ServSto()
         Try
-            Using sc As New ServiceController(Panelara.SelectedItems(0).SubItems(4).Text)
+            Using sc As New ServiceController(ListView1.SelectedItems(0).SubItems(4).Text)
                 ' Stop also stops running services that depend on this one; their rows keep their
                 ' old status text until the next refresh.
                 sc.Stop()
                 ' Blocks the UI thread, for at most 30 seconds, until the service reports Stopped.
                 sc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
             End Using
-            Panelara.SelectedItems(0).SubItems(1).Text = "Stopped"
+            ListView1.SelectedItems(0).SubItems(1).Text = "Stopped"
         Catch
             MsgBox("Error.")
         End Try
-        Call Ckicarw()
+        Call CheckSelected()
     End Sub
 
     ''' <summary>
@@ -1073,66 +1073,66 @@ Partial Public Class Form1
     ''' and Stopped, such as StartPending, leave the start and stop links as they were. The context
     ''' menu copies these states, so this method drives both the links and the menu.
     ''' </summary>
-    Private Sub Ckicarw()
+    Private Sub CheckSelected()
 
         Try
             ' With no row selected, SelectedItems(0) throws and the Catch below reloads the whole
             ' list.
-            If Panelara.SelectedItems(0).Text <> "" Then
+            If ListView1.SelectedItems(0).Text <> "" Then
 
-                kryptonrichtextbox1.Text = Panelara.SelectedItems(0).SubItems(5).Text
-                kryptonrichtextbox2.Text = Panelara.SelectedItems(0).SubItems(6).Text
+                kryptonrichtextbox1.Text = ListView1.SelectedItems(0).SubItems(5).Text
+                kryptonrichtextbox2.Text = ListView1.SelectedItems(0).SubItems(6).Text
 
-                If Panelara.SelectedItems(0).SubItems(2).Text = "Automatic" Then
+                If ListView1.SelectedItems(0).SubItems(2).Text = "Automatic" Then
 
                     Me.KryptonLinkLabel4.Enabled = False
                     Me.KryptonLinkLabel5.Enabled = True
                     Me.KryptonLinkLabel6.Enabled = True
                     Me.KryptonLinkLabel10.Enabled = True
-                    If Panelara.SelectedItems(0).SubItems(1).Text = "Running" Then
+                    If ListView1.SelectedItems(0).SubItems(1).Text = "Running" Then
                         Me.KryptonLinkLabel2.Enabled = False
                         Me.KryptonLinkLabel3.Enabled = True
-                    ElseIf Panelara.SelectedItems(0).SubItems(1).Text = "Stopped" Then
+                    ElseIf ListView1.SelectedItems(0).SubItems(1).Text = "Stopped" Then
                         Me.KryptonLinkLabel2.Enabled = True
                         Me.KryptonLinkLabel3.Enabled = False
                     End If
-                ElseIf Panelara.SelectedItems(0).SubItems(2).Text = "Manual" Then
+                ElseIf ListView1.SelectedItems(0).SubItems(2).Text = "Manual" Then
                     Me.KryptonLinkLabel4.Enabled = True
                     Me.KryptonLinkLabel5.Enabled = False
                     Me.KryptonLinkLabel6.Enabled = True
                     Me.KryptonLinkLabel10.Enabled = True
-                    If Panelara.SelectedItems(0).SubItems(1).Text = "Running" Then
+                    If ListView1.SelectedItems(0).SubItems(1).Text = "Running" Then
                         Me.KryptonLinkLabel2.Enabled = False
                         Me.KryptonLinkLabel3.Enabled = True
-                    ElseIf Panelara.SelectedItems(0).SubItems(1).Text = "Stopped" Then
+                    ElseIf ListView1.SelectedItems(0).SubItems(1).Text = "Stopped" Then
                         Me.KryptonLinkLabel2.Enabled = True
                         Me.KryptonLinkLabel3.Enabled = False
                     End If
-                ElseIf Panelara.SelectedItems(0).SubItems(2).Text = "Disabled" Then
+                ElseIf ListView1.SelectedItems(0).SubItems(2).Text = "Disabled" Then
                     Me.KryptonLinkLabel4.Enabled = True
                     Me.KryptonLinkLabel5.Enabled = True
                     Me.KryptonLinkLabel6.Enabled = False
                     Me.KryptonLinkLabel10.Enabled = True
-                    If Panelara.SelectedItems(0).SubItems(1).Text = "Running" Then
+                    If ListView1.SelectedItems(0).SubItems(1).Text = "Running" Then
                         Me.KryptonLinkLabel2.Enabled = False
                         Me.KryptonLinkLabel3.Enabled = True
-                    ElseIf Panelara.SelectedItems(0).SubItems(1).Text = "Stopped" Then
+                    ElseIf ListView1.SelectedItems(0).SubItems(1).Text = "Stopped" Then
                         ' A disabled service can't be started, so neither start nor stop is
                         ' offered while it is stopped.
                         Me.KryptonLinkLabel3.Enabled = False
                         Me.KryptonLinkLabel2.Enabled = False
                     End If
-                ElseIf Panelara.SelectedItems(0).SubItems(2).Text = "Automatic (Delayed)" Then
+                ElseIf ListView1.SelectedItems(0).SubItems(2).Text = "Automatic (Delayed)" Then
                     Me.KryptonLinkLabel4.Enabled = True
                     Me.KryptonLinkLabel5.Enabled = True
                     Me.KryptonLinkLabel6.Enabled = True
                     Me.KryptonLinkLabel10.Enabled = False
 
 
-                    If Panelara.SelectedItems(0).SubItems(1).Text = "Running" Then
+                    If ListView1.SelectedItems(0).SubItems(1).Text = "Running" Then
                         Me.KryptonLinkLabel2.Enabled = False
                         Me.KryptonLinkLabel3.Enabled = True
-                    ElseIf Panelara.SelectedItems(0).SubItems(1).Text = "Stopped" Then
+                    ElseIf ListView1.SelectedItems(0).SubItems(1).Text = "Stopped" Then
                         Me.KryptonLinkLabel2.Enabled = True
                         Me.KryptonLinkLabel3.Enabled = False
                     End If
@@ -1153,7 +1153,7 @@ Partial Public Class Form1
             ' which also empties the detail boxes and disables every task link. A key press with
             ' no selection therefore triggers a full reload.
             Dim sorter As New ListViewSorter(0, ListViewSorter.EnumSortOrder.Ascending)
-            Panelara.ListViewItemSorter = sorter
+            ListView1.ListViewItemSorter = sorter
             Call ReadSvcs()
 
         End Try
@@ -1170,12 +1170,12 @@ Partial Public Class Form1
     ''' KeyDown fires before an arrow key moves the selection, so the KeyUp handler below is what
     ''' catches the newly selected row.
     ''' </summary>
-    Private Sub Down_(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Panelara.KeyDown
-        Call Ckicarw()
+    Private Sub Down_(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyDown
+        Call CheckSelected()
     End Sub
 
-    Private Sub Up_(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Panelara.KeyUp
-        Call Ckicarw()
+    Private Sub Up_(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyUp
+        Call CheckSelected()
     End Sub
 
     ''' <summary>
@@ -1187,62 +1187,62 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub KryptonLinkLabel4_Click() Handles KryptonLinkLabel4.Click
         Try
-            If Panelara.SelectedItems(0).Text <> "" Then
-                Shell("sc config """ & Panelara.SelectedItems(0).SubItems(4).Text.Replace("""", "") & """ start= auto", AppWinStyle.Hide, True)
+            If ListView1.SelectedItems(0).Text <> "" Then
+                Shell("sc config """ & ListView1.SelectedItems(0).SubItems(4).Text.Replace("""", "") & """ start= auto", AppWinStyle.Hide, True)
             End If
-            ' The text must equal what ReadSvcs writes for Start 2, because Ckicarw and the
+            ' The text must equal what ReadSvcs writes for Start 2, because CheckSelected and the
             ' profile file both read this column.
-            Panelara.SelectedItems(0).SubItems(2).Text = "Automatic"
+            ListView1.SelectedItems(0).SubItems(2).Text = "Automatic"
         Catch
             MsgBox("Error.")
         End Try
-        Call Ckicarw()
+        Call CheckSelected()
     End Sub
     ''' <summary>
     ''' Same pattern as the automatic handler; "demand" is sc's value for Manual.
     ''' </summary>
     Private Sub KryptonLinkLabel5_Click() Handles KryptonLinkLabel5.Click
         Try
-            If Panelara.SelectedItems(0).Text <> "" Then
-                Shell("sc config """ & Panelara.SelectedItems(0).SubItems(4).Text.Replace("""", "") & """ start= demand", AppWinStyle.Hide, True)
+            If ListView1.SelectedItems(0).Text <> "" Then
+                Shell("sc config """ & ListView1.SelectedItems(0).SubItems(4).Text.Replace("""", "") & """ start= demand", AppWinStyle.Hide, True)
             End If
-            Panelara.SelectedItems(0).SubItems(2).Text = "Manual"
+            ListView1.SelectedItems(0).SubItems(2).Text = "Manual"
         Catch
             MsgBox("Error.")
         End Try
-        Call Ckicarw()
+        Call CheckSelected()
     End Sub
     ''' <summary>
     ''' Same pattern; "disabled" is sc's value for Disabled.
     ''' </summary>
     Private Sub KryptonLinkLabel6_Click() Handles KryptonLinkLabel6.Click
         Try
-            If Panelara.SelectedItems(0).Text <> "" Then
-                Shell("sc config """ & Panelara.SelectedItems(0).SubItems(4).Text.Replace("""", "") & """ start= disabled", AppWinStyle.Hide, True)
+            If ListView1.SelectedItems(0).Text <> "" Then
+                Shell("sc config """ & ListView1.SelectedItems(0).SubItems(4).Text.Replace("""", "") & """ start= disabled", AppWinStyle.Hide, True)
             End If
 
-            Panelara.SelectedItems(0).SubItems(2).Text = "Disabled"
+            ListView1.SelectedItems(0).SubItems(2).Text = "Disabled"
         Catch
             MsgBox("Error.")
         End Try
-        Call Ckicarw()
+        Call CheckSelected()
     End Sub
 
     ''' <summary>
     ''' "delayed-auto" is sc's value for Automatic (Delayed). Its link and menu item are turned off
-    ''' on XP by Ckicarw and the menu Opening handler.
+    ''' on XP by CheckSelected and the menu Opening handler.
     ''' </summary>
     Private Sub DelayedAutoStart()
         Try
-            If Panelara.SelectedItems(0).Text <> "" Then
-                Shell("sc config """ & Panelara.SelectedItems(0).SubItems(4).Text.Replace("""", "") & """ start= delayed-auto", AppWinStyle.Hide, True)
+            If ListView1.SelectedItems(0).Text <> "" Then
+                Shell("sc config """ & ListView1.SelectedItems(0).SubItems(4).Text.Replace("""", "") & """ start= delayed-auto", AppWinStyle.Hide, True)
             End If
             ' Must match the text ReadSvcs writes for Start 2 with DelayedAutoStart 1.
-            Panelara.SelectedItems(0).SubItems(2).Text = "Automatic (Delayed)"
+            ListView1.SelectedItems(0).SubItems(2).Text = "Automatic (Delayed)"
         Catch
             MsgBox("Error.")
         End Try
-        Call Ckicarw()
+        Call CheckSelected()
     End Sub
 
     Private Sub AutoDelayMenu() Handles KryptonLinkLabel10.Click
@@ -1256,9 +1256,9 @@ Partial Public Class Form1
     ''' Always ascending, so clicking the same column again gives the same order. sorteg keeps the
     ''' column so ReadSvcs can restore it after a refresh.
     ''' </summary>
-    Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles Panelara.ColumnClick
+    Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
         Dim sorter As New ListViewSorter(e.Column, ListViewSorter.EnumSortOrder.Ascending)
-        Panelara.ListViewItemSorter = sorter
+        ListView1.ListViewItemSorter = sorter
         sorteg = e.Column
     End Sub
 
@@ -1308,7 +1308,7 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Copies the task link states into the context menu each time it opens, so Ckicarw stays the
+    ''' Copies the task link states into the context menu each time it opens, so CheckSelected stays the
     ''' one place that decides what is allowed. Menu item 2 is a single Start/Stop toggle: its
     ''' caption and icon follow KryptonLinkLabel2, and it is disabled only when both the start and
     ''' stop links are off.
@@ -1440,7 +1440,7 @@ Partial Public Class Form1
         ' OpenFileDialog1_FileOk splits on "-->". A file that can't be written gives "Error.".
         Try
             Using sw As System.IO.StreamWriter = System.IO.File.CreateText(SaveFileDialog1.FileName)
-                For Each item As ListViewItem In Panelara.Items
+                For Each item As ListViewItem In ListView1.Items
                     ' A row with fewer than three columns throws here. The Using block closes the
                     ' partly written file and "Error." is shown.
                     sw.WriteLine(item.Text & "-->" & item.SubItems(2).Text)
