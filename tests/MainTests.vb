@@ -63,7 +63,7 @@ Public Class MainTests
         Dim form As Main = Opened()
         form.ContextMenuStrip1.Show(form, Drawing.Point.Empty)
         Pump()
-        Dim english As ToolStripItem = form.LanToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().Single()
+        Dim english As ToolStripItem = form.LanguageToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().Single()
         Assert.Equal("English", english.Text)
         Store("AcmeBackup", "Start", 4)
         english.PerformClick()

@@ -57,8 +57,8 @@ Partial Class Main
         Me.KryptonLabel1 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.KryptonButton1 = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.LanToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.GuageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LanguageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ThemeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Office2010BlueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Office2010BlackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Office2010SilverToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -413,24 +413,24 @@ Partial Class Main
         'ContextMenuStrip1
         '
         Me.ContextMenuStrip1.Font = New System.Drawing.Font("Segoe UI", 9.0!)
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LanToolStripMenuItem, Me.GuageToolStripMenuItem, Me.ToolStripSeparator5, Me.CheckForUpdatesToolStripMenuItem, Me.AboutToolStripMenuItem, Me.ExitToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LanguageToolStripMenuItem, Me.ThemeToolStripMenuItem, Me.ToolStripSeparator5, Me.CheckForUpdatesToolStripMenuItem, Me.AboutToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip2"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(171, 142)
         '
-        'LanToolStripMenuItem
+        'LanguageToolStripMenuItem
         '
-        Me.LanToolStripMenuItem.Image = My.Resources.Resources.Update
-        Me.LanToolStripMenuItem.Name = "LanToolStripMenuItem"
-        Me.LanToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
-        Me.LanToolStripMenuItem.Text = "Language"
+        Me.LanguageToolStripMenuItem.Image = My.Resources.Resources.Update
+        Me.LanguageToolStripMenuItem.Name = "LanguageToolStripMenuItem"
+        Me.LanguageToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
+        Me.LanguageToolStripMenuItem.Text = "Language"
         '
-        'GuageToolStripMenuItem
+        'ThemeToolStripMenuItem
         '
-        Me.GuageToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Office2010BlueToolStripMenuItem, Me.Office2010BlackToolStripMenuItem, Me.Office2010SilverToolStripMenuItem, Me.ToolStripSeparator9, Me.Office2007BlueToolStripMenuItem, Me.Office2007BlackToolStripMenuItem, Me.Office2007SilverToolStripMenuItem, Me.ToolStripSeparator7, Me.SparkleOrangeToolStripMenuItem, Me.SparklePurpleToolStripMenuItem, Me.SparkleToolStripMenuItem, Me.ToolStripSeparator8, Me.Office2003ToolStripMenuItem, Me.ProfessionalSystemToolStripMenuItem})
-        Me.GuageToolStripMenuItem.Image = My.Resources.Resources.Window_Style
-        Me.GuageToolStripMenuItem.Name = "GuageToolStripMenuItem"
-        Me.GuageToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
-        Me.GuageToolStripMenuItem.Text = "Theme"
+        Me.ThemeToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Office2010BlueToolStripMenuItem, Me.Office2010BlackToolStripMenuItem, Me.Office2010SilverToolStripMenuItem, Me.ToolStripSeparator9, Me.Office2007BlueToolStripMenuItem, Me.Office2007BlackToolStripMenuItem, Me.Office2007SilverToolStripMenuItem, Me.ToolStripSeparator7, Me.SparkleOrangeToolStripMenuItem, Me.SparklePurpleToolStripMenuItem, Me.SparkleToolStripMenuItem, Me.ToolStripSeparator8, Me.Office2003ToolStripMenuItem, Me.ProfessionalSystemToolStripMenuItem})
+        Me.ThemeToolStripMenuItem.Image = My.Resources.Resources.Window_Style
+        Me.ThemeToolStripMenuItem.Name = "ThemeToolStripMenuItem"
+        Me.ThemeToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
+        Me.ThemeToolStripMenuItem.Text = "Theme"
         '
         'Office2010BlueToolStripMenuItem
         '
@@ -735,8 +735,8 @@ Partial Class Main
     Friend WithEvents KryptonRichTextBox1 As ComponentFactory.Krypton.Toolkit.KryptonRichTextBox
     Private WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents LanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents GuageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LanguageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -152,10 +152,10 @@ Public Class Main
         Dim lvwColumnSorter As New ListViewSorter(sorteg, ListViewSorter.EnumSortOrder.Ascending) 'sort collums
         Me.ListView1.ListViewItemSorter = lvwColumnSorter
     End Sub
-    Public Function Check_StartUp_Type(ByVal RegistryValue) As String
+    Public Function Check_StartUp_Type(ByVal serviceName) As String
         'This function receives a servicename and checks the startup type of the service. It assigns a specific setting based on the servicename, in service registry.
-        Dim startg As Integer = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & RegistryValue, "Start", "0")
-        Dim startd As Integer = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & RegistryValue, "DelayedAutoStart", "0")
+        Dim startg As Integer = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & serviceName, "Start", "0")
+        Dim startd As Integer = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\" & serviceName, "DelayedAutoStart", "0")
         ' Start 2 is automatic, 3 is manual and 4 is disabled. DelayedAutoStart 1 together with
         ' Start 2 means delayed automatic. Missing values read as 0. Any other Start value matches
         ' none of these lines, and the function returns Nothing.
@@ -166,12 +166,12 @@ Public Class Main
     End Function
     Private Function Get_Description(ByVal servname) As String
         ' This function gets the description of a service from the registry and returns it. (Please see Main.FirstLoad_GetServicesInfo() function).
-        Using command2 As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzServicesManager", False)
+        Using descriptionsKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Gartalin Ultimate Tools\MzServicesManager", False)
             ' The key is created by FirstLoad_GetServicesInfo. OpenSubKey returns Nothing if it is
             ' missing, and this line then throws. When no value name matches, the function returns
             ' Nothing.
-            Dim ValuseNames As String() = command2.GetValueNames()
-            For Each ValueName As String In ValuseNames
+            Dim ValueNames As String() = descriptionsKey.GetValueNames()
+            For Each ValueName As String In ValueNames
                 If ValueName = servname Then
                     Return My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools\MzServicesManager", ValueName, "")
                 End If
@@ -434,7 +434,7 @@ Public Class Main
     End Sub
 
     '--Themes--'
-    Private Sub Change_Theme(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles GuageToolStripMenuItem.DropDownItemClicked
+    Private Sub Change_Theme(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ThemeToolStripMenuItem.DropDownItemClicked
         ' The clicked item's text is stored as it is and matched later by Load_Theme. Theme menu
         ' texts and the strings in Load_Theme must therefore stay identical, and Load_Translation
         ' does not translate them.
@@ -483,7 +483,7 @@ Public Class Main
         Dim str As String
 
         ' Rebuilt on every opening, so added or removed language files show up without duplicates.
-        Me.LanToolStripMenuItem.DropDownItems.Clear() 'Clears it first
+        Me.LanguageToolStripMenuItem.DropDownItems.Clear() 'Clears it first
         Try '--Languages--'
             ' Only files with exactly one MzUltimateTools/MzServicesManager node are offered. A
             ' file that fails to load ends the scan, because the Try wraps the whole loop.
@@ -492,7 +492,7 @@ Public Class Main
                 If xmlDoc.SelectNodes("MzUltimateTools/MzServicesManager").Count = 1 Then
                     ' The menu text is the file name without ".xml". Load_Translation turns it
                     ' back into the path, and it is saved as the language setting.
-                    LanToolStripMenuItem.DropDownItems.Add(My.Computer.FileSystem.GetFileInfo(str).Name.Replace(".xml", ""))
+                    LanguageToolStripMenuItem.DropDownItems.Add(My.Computer.FileSystem.GetFileInfo(str).Name.Replace(".xml", ""))
                 End If
             Next
         Catch
@@ -502,7 +502,7 @@ Public Class Main
         Catch
         End Try
         Try '--Language--'
-            For Each menuItem As ToolStripMenuItem In Me.LanToolStripMenuItem.DropDownItems
+            For Each menuItem As ToolStripMenuItem In Me.LanguageToolStripMenuItem.DropDownItems
                 If menuItem.Text = _Languuage_ Then
                     menuItem.Checked = True
                     Exit For
@@ -511,7 +511,7 @@ Public Class Main
         Catch
         End Try
     End Sub
-    Private Sub LanToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles LanToolStripMenuItem.DropDownItemClicked
+    Private Sub LanguageToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles LanguageToolStripMenuItem.DropDownItemClicked
         '--Language--'
         _Languuage_ = e.ClickedItem.Text
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzServicesManager_Language", e.ClickedItem.Text)
@@ -769,8 +769,8 @@ Public Class Main
                     Me.ListView1.Columns.Item(1).Text = xmlNd.Item("col2").InnerText
                     Me.ListView1.Columns.Item(2).Text = xmlNd.Item("col3").InnerText
                     Me.ListView1.Columns.Item(3).Text = xmlNd.Item("col4").InnerText
-                    Me.LanToolStripMenuItem.Text = xmlNd.Item("lang").InnerText
-                    Me.GuageToolStripMenuItem.Text = xmlNd.Item("theme").InnerText
+                    Me.LanguageToolStripMenuItem.Text = xmlNd.Item("lang").InnerText
+                    Me.ThemeToolStripMenuItem.Text = xmlNd.Item("theme").InnerText
                     Me.CheckForUpdatesToolStripMenuItem.Text = xmlNd.Item("upd").InnerText
                     Me.AboutToolStripMenuItem.Text = xmlNd.Item("about").InnerText
                     Me.ExitToolStripMenuItem.Text = xmlNd.Item("exit").InnerText
