@@ -144,7 +144,7 @@ Public Class Main
             ' columns. They carry the service key name and the description as hidden data for each
             ' row. List_Clicked, the start-type actions and the profile code all read them by
             ' these indexes, so inserting a sub item before them shifts every reader.
-            item.SubItems.Add(program.ServiceName.ToString) ' Sub Item 4
+            item.SubItems.Add(program.ServiceName) ' Sub Item 4
             item.SubItems.Add(Get_Description(program.DisplayName)) ' Sub Item 5
             '----------------------------
         Next
@@ -246,9 +246,9 @@ Public Class Main
                 Me.KryptonLinkLabel2.Enabled = False ' Start is disabled 
                 Me.KryptonLinkLabel3.Enabled = False ' Stops is disabled 
             End If
-            ' Chr(13) puts the description on its own line. Sub item 5 is the cached description,
+            ' vbCr puts the description on its own line. Sub item 5 is the cached description,
             ' empty when none was stored.
-            Me.KryptonRichTextBox1.Text = "Service description:" & Chr(13) & Me.ListView1.SelectedItems.Item(0).SubItems(5).Text 'Show service description on richtext
+            Me.KryptonRichTextBox1.Text = "Service description:" & vbCr & Me.ListView1.SelectedItems.Item(0).SubItems(5).Text 'Show service description on richtext
             scx.Dispose()
         Catch
             Me.KryptonLinkLabel2.Enabled = False '"Start" is disabled
@@ -636,8 +636,7 @@ Public Class Main
             Profiles.ListView1.Items.Clear()
             Profiles.KryptonTextBox1.Text = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Name.Replace(".mzp", "") 'Set profile name for saving
             Profiles.KryptonTextBox2.Text = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Directory.FullName
-            Dim str As String = OpenFileDialog1.FileName
-            Dim profileLines() As String = System.IO.File.ReadAllLines(str)
+            Dim profileLines() As String = System.IO.File.ReadAllLines(OpenFileDialog1.FileName)
             For Each line As String In profileLines
                 Dim indexString As Integer = line.IndexOf("-->")
                 Dim chain1, chain2 As String

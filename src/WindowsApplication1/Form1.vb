@@ -122,7 +122,6 @@ Partial Public Class Form1
                     LVW.SubItems.Add("Manual")
                 End If
 
-10:
                 ' The path as Tropopoiisi cleaned it above.
                 LVW.SubItems.Add(imagePath)
                 ' Column 4 is the key name that ServiceController and sc config need. The display
@@ -165,16 +164,15 @@ Partial Public Class Form1
     ''' </summary>
     Private Function Tropopoiisi(ByVal onomaarxeiou As String) As String
         Dim aresult As Boolean
-        Dim onomaarxeiouV As String = onomaarxeiou
 
-        aresult = onomaarxeiouV.StartsWith(Chr(34))
+        aresult = onomaarxeiou.StartsWith(ControlChars.Quote)
         Try
             If aresult = True Then
                 ' Uses the last quote, so a quoted argument after the path is cut off along with
                 ' the rest. A value whose only quote is the leading one becomes empty here.
-                Dim positionV As Integer = onomaarxeiouV.LastIndexOf(Chr(34))
-                onomaarxeiouV = onomaarxeiouV.Remove(positionV)
-                onomaarxeiouV = onomaarxeiouV.Trim(Chr(34))
+                Dim positionV As Integer = onomaarxeiou.LastIndexOf(ControlChars.Quote)
+                onomaarxeiou = onomaarxeiou.Remove(positionV)
+                onomaarxeiou = onomaarxeiou.Trim(ControlChars.Quote)
             End If
         Catch
         End Try
@@ -182,24 +180,24 @@ Partial Public Class Form1
         Try
             ' Cuts at the first "/" to drop switches. Example: "C:\x\svc.exe /run" becomes
             ' "C:\x\svc.exe " with the trailing space kept.
-            Dim positionV As Integer = onomaarxeiouV.IndexOf("/")
+            Dim positionV As Integer = onomaarxeiou.IndexOf("/")
             If positionV <> -1 Then
-                onomaarxeiouV = onomaarxeiouV.Remove(positionV)
+                onomaarxeiou = onomaarxeiou.Remove(positionV)
             End If
         Catch
         End Try
 
         Try
-            aresult = onomaarxeiouV.Contains("-")
+            aresult = onomaarxeiou.Contains("-")
             If aresult = True Then
                 ' Cuts only when the last "-" comes after the last ".", meaning a hyphen follows
                 ' the file extension; the cut itself starts at the first "-". Example:
                 ' "C:\Windows\system32\svchost.exe -k netsvcs" becomes
                 ' "C:\Windows\system32\svchost.exe " with the trailing space kept.
-                Dim mexri As Integer = onomaarxeiouV.LastIndexOf(".")
-                Dim allo As Integer = onomaarxeiouV.LastIndexOf("-")
+                Dim mexri As Integer = onomaarxeiou.LastIndexOf(".")
+                Dim allo As Integer = onomaarxeiou.LastIndexOf("-")
                 If mexri <> -1 And allo > mexri Then
-                    onomaarxeiouV = onomaarxeiouV.Remove(onomaarxeiouV.IndexOf("-"))
+                    onomaarxeiou = onomaarxeiou.Remove(onomaarxeiou.IndexOf("-"))
                 End If
             End If
         Catch
@@ -208,9 +206,9 @@ Partial Public Class Form1
         Try
             ' The match is case-sensitive, and the replacement is the fixed text "C:\Program
             ' Files".
-            aresult = onomaarxeiouV.Contains("%ProgramFiles%")
+            aresult = onomaarxeiou.Contains("%ProgramFiles%")
             If aresult = True Then
-                onomaarxeiouV = onomaarxeiouV.Replace("%ProgramFiles%", "C:\Program Files")
+                onomaarxeiou = onomaarxeiou.Replace("%ProgramFiles%", "C:\Program Files")
             End If
         Catch
         End Try
@@ -218,27 +216,27 @@ Partial Public Class Form1
 
         Try
             ' Removes quotes left at either end by the earlier cuts.
-            onomaarxeiouV = onomaarxeiouV.Trim(Chr(34))
+            onomaarxeiou = onomaarxeiou.Trim(ControlChars.Quote)
         Catch
         End Try
 
         Try
             ' Matches only this lowercase spelling. The replacement is the Windows folder path, the
             ' value of SystemRoot.
-            aresult = onomaarxeiouV.Contains("%systemroot%")
+            aresult = onomaarxeiou.Contains("%systemroot%")
             If aresult = True Then
                 Dim path = System.Environment.GetFolderPath(Environment.SpecialFolder.Windows)
-                onomaarxeiouV = onomaarxeiouV.Replace("%systemroot%", path)
+                onomaarxeiou = onomaarxeiou.Replace("%systemroot%", path)
             End If
         Catch
         End Try
 
 
         Try
-            onomaarxeiouV = onomaarxeiouV.Trim(Chr(34))
+            onomaarxeiou = onomaarxeiou.Trim(ControlChars.Quote)
         Catch
         End Try
-        Return onomaarxeiouV
+        Return onomaarxeiou
     End Function
 
     ''' <summary>
