@@ -1,7 +1,7 @@
 Imports WindowsApplication1
 
 ''' <summary>
-''' Form1's profile jobs: save, view, load and apply (.mzs), and Optimize Services, through the
+''' Form1's profile tasks: save, view, load and apply (.mzs), and Optimize Services, through the
 ''' program's own dialogs.
 ''' </summary>
 Public Class ProfileTests

@@ -4,7 +4,7 @@ Imports Microsoft.Win32
 Imports WindowsApplication1
 
 ''' <summary>
-''' Form1's service jobs, through its own handlers, the service-manager stand-in and sc.
+''' Form1's service tasks, through its own handlers, the service-manager stand-in and sc.
 ''' </summary>
 Public Class ServiceTests
     Inherits UiTest

@@ -4,7 +4,7 @@ Public Class StartTests
     Inherits UiTest
 
     ''' <summary>
-    ''' Job 1: the program started from its executable keeps its window open; a copy started while
+    ''' The program started from its executable keeps its window open; a copy started while
     ''' two others run says so and closes.
     ''' </summary>
     <Fact>
