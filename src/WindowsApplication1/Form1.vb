@@ -1020,7 +1020,7 @@ Partial Public Class Form1
         Call CheckSelected()
     End Sub
 
-    Private Sub ToolStripButton2_Click() Handles KryptonLinkLabel1.Click
+    Private Sub KryptonLinkLabel1_Click() Handles KryptonLinkLabel1.Click
         ' ReadSvcs replaces this sorter with one on sorteg.
         Dim sorter As New ListViewSorter(0, ListViewSorter.EnumSortOrder.Ascending)
         ListView1.ListViewItemSorter = sorter
@@ -1246,7 +1246,7 @@ Partial Public Class Form1
     Private Sub AutoDelayMenu() Handles KryptonLinkLabel10.Click
         Call DelayedAutoStart()
     End Sub
-    Private Sub AutoDelayContex() Handles DelayedAutoStartToolStripMenuItem.Click
+    Private Sub AutoDelayContext() Handles DelayedAutoStartToolStripMenuItem.Click
         Call DelayedAutoStart()
     End Sub
 
@@ -1281,8 +1281,8 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStripMenuItem1_Refrsh() Handles ToolStripMenuItem1.Click
-        Call ToolStripButton2_Click()
+    Private Sub ToolStripMenuItem1_Refresh() Handles ToolStripMenuItem1.Click
+        Call KryptonLinkLabel1_Click()
     End Sub
 
     Private Sub ToolStripMenuItem2_Start() Handles ToolStripMenuItem2.Click
